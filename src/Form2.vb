@@ -1,0 +1,6 @@
+''' <summary>
+''' Declares no members, fields or handlers of its own.
+''' </summary>
+Class Form2
+
+End Class

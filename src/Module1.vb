@@ -1,0 +1,46 @@
+Imports Microsoft.Win32
+
+Module Module1
+
+    Public Class myStartupClass
+
+        Shared Sub Main()
+            Dim frmToLoad As String
+
+            DoesFormKeyExist() ' check to see if our Startup key exists
+            frmToLoad = GetSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "") ' find out which form to start
+
+            Select Case frmToLoad ' load the appropriate form
+
+                Case "Form1" ' form1 was the startup form
+                    Application.Run(New Form1)
+                Case "FormHome"
+                    Application.Run(New frmHome)
+
+            End Select
+        End Sub
+    End Class
+
+    Public Sub DITAUpdatesGroupBoxSmall()
+        Form1.grpDITAOTUpdates.Size = New Size(471, 60)
+    End Sub
+
+    Public Sub DITAUpdatesGroupBoxLarge()
+        Form1.grpDITAOTUpdates.Size = New Size(471, 186)
+    End Sub
+
+    Public Sub DeleteSetting(ByVal AppName As String, Optional ByVal Section As String = vbNullString, Optional ByVal Key As String = vbNullString)
+    End Sub
+
+    Private Sub DoesFormKeyExist()
+        Dim key As String
+        key = "SOFTWARE\\VB and VBA Program Settings\\SelvoTix DITA Tools\\Startup"
+        ' Open the key to see if it exists, and if it doesn't set it up
+        If Registry.CurrentUser.OpenSubKey(key, True) Is Nothing Then
+            Registry.CurrentUser.CreateSubKey(key)
+            SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "FormHome")
+        End If
+
+    End Sub
+
+End Module

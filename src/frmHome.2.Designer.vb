@@ -1,0 +1,57 @@
+Partial Class frmHome
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblSettings As System.Windows.Forms.Label
+    Friend WithEvents picSettingsIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents picHelp As System.Windows.Forms.PictureBox
+    Friend WithEvents lblHelp As System.Windows.Forms.Label
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents pnlInfo As System.Windows.Forms.Panel
+    Friend WithEvents picGreenIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents lblInfoHeading As System.Windows.Forms.Label
+    Friend WithEvents lblInfoDesc As System.Windows.Forms.Label
+    Friend WithEvents btnGoDitaval As System.Windows.Forms.Button
+    Friend WithEvents picTALLENEXLogo As System.Windows.Forms.PictureBox
+    Friend WithEvents lblWK As System.Windows.Forms.Label
+    Friend WithEvents lblFS As System.Windows.Forms.Label
+    Friend WithEvents btnGoDITAOT As System.Windows.Forms.Button
+    Friend WithEvents btnGoContentPrep As System.Windows.Forms.Button
+    Friend WithEvents pnlSidebarConvert As System.Windows.Forms.Panel
+    Friend WithEvents pnlSidebarDITAOT As System.Windows.Forms.Panel
+    Friend WithEvents pnlSidebarDitaval As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDitavalDef As System.Windows.Forms.TextBox
+    Friend WithEvents LinkLabel6 As System.Windows.Forms.LinkLabel
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents pnlSidebarHome As System.Windows.Forms.Panel
+    Friend WithEvents pnlDITAToolsUpdate As System.Windows.Forms.Panel
+    Friend WithEvents lblWouldYouLikeToUpdateDesc As System.Windows.Forms.Label
+    Friend WithEvents lblNewVersion As System.Windows.Forms.Label
+    Friend WithEvents lblWouldYouLikeToUpdate As System.Windows.Forms.Label
+    Friend WithEvents lblVersionAvailable As System.Windows.Forms.Label
+    Friend WithEvents lblLatestVersion As System.Windows.Forms.Label
+    Friend WithEvents lblDownloading As System.Windows.Forms.Label
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents pnlSidebarDITAToolsUpdate As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents LinkLabel7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnOpenDlownloadLocation As System.Windows.Forms.Button
+    Friend WithEvents LinkLabel8 As System.Windows.Forms.LinkLabel
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents cbSaveAsDefaultDVLoc As System.Windows.Forms.CheckBox
+    Friend WithEvents btnDitavalLocation As System.Windows.Forms.Button
+    Friend WithEvents txtDitavalName As System.Windows.Forms.TextBox
+    Friend WithEvents btnRemoveAll As System.Windows.Forms.Button
+    Friend WithEvents lvFilters As System.Windows.Forms.ListView
+    Friend WithEvents btnRemoveFilter As System.Windows.Forms.Button
+End Class

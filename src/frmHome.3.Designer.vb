@@ -1,0 +1,59 @@
+Partial Class frmHome
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnAddFilter As System.Windows.Forms.Button
+    Friend WithEvents gbOpenDitaval As System.Windows.Forms.GroupBox
+    Friend WithEvents rbShowInExplorer As System.Windows.Forms.RadioButton
+    Friend WithEvents rbOpenApplication As System.Windows.Forms.RadioButton
+    Friend WithEvents btnOpenDitaval As System.Windows.Forms.Button
+    Friend WithEvents btnCreateDitaval As System.Windows.Forms.Button
+    Friend WithEvents pnlExtensionMissing As System.Windows.Forms.Panel
+    Friend WithEvents btnExtensionMissingOK As System.Windows.Forms.Button
+    Friend WithEvents cbAddExtensionAutomatically As System.Windows.Forms.CheckBox
+    Friend WithEvents txtWhoaDescription As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtInstruction As System.Windows.Forms.TextBox
+    Friend WithEvents wbHome As System.Windows.Forms.WebBrowser
+    Friend WithEvents pnlContentPrepInfo As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel11 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel10 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents LinkLabelStepsForContentPrep As System.Windows.Forms.LinkLabel
+    Friend WithEvents PictureBox10 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox11 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblDone As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents pnlReleaseNotes As System.Windows.Forms.Panel
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox12 As System.Windows.Forms.PictureBox
+    Friend WithEvents WebBrowser2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents picSelectionIndicator As System.Windows.Forms.PictureBox
+    Friend WithEvents lnkDITAOTReleaseNotes As System.Windows.Forms.LinkLabel
+    Friend WithEvents PictureBox13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents LinkLabel9 As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnPublishingAssistant As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox15 As System.Windows.Forms.PictureBox
+    Friend WithEvents pnlPubAssist As System.Windows.Forms.Panel
+    Friend WithEvents pnlSidebarPubAssist As System.Windows.Forms.Panel
+    Friend WithEvents btnProfileGo As System.Windows.Forms.Button
+    Friend WithEvents btnDelSelProfile As System.Windows.Forms.Button
+    Friend WithEvents btnAddProfile1 As System.Windows.Forms.Button
+    Friend WithEvents lstProfiles As System.Windows.Forms.ListView
+    Friend WithEvents GroupBox10 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtProfileName1 As System.Windows.Forms.TextBox
+
+End Class

@@ -1,0 +1,143 @@
+Imports System.ComponentModel
+Imports System.IO
+
+Partial Public Class frmHome
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Archives the chosen target folder into a timestamped zip, clears it, then copies the
+    ''' source folder's files and subfolders into it. Any error jumps to L1.
+    ''' </summary>
+    Private Sub BackgroundWorker3_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker3.DoWork
+        On Error GoTo L1
+        Me.Cursor = Cursors.WaitCursor
+        ProgressBar1.Visible = True
+        Dim ProfilePubLoc As String
+        Dim ProfileZipContent As String
+        ' With no focused row this raises error 91, which L1 reports as a missing profile
+        ' selection.
+        ProfilePubLoc = lstProfiles.FocusedItem.SubItems(1).Text
+        ProfileZipContent = ""
+        Dim sourceDirectory2 As New System.IO.DirectoryInfo(ProfilePubLoc)
+        Dim dtNow2 As DateTime = System.DateTime.Now
+        Dim dtFormat2 As String = "yyyyMMdd-HHMM"
+        ' Minute resolution, so two publishes of one profile within the same minute produce
+        ' the same zip name.
+        Dim dtNowFormat2 As String = System.DateTime.Now.ToString("yyyyMMdd-HHmm")
+        dtNow2.ToString(dtFormat2)
+        ' ZipArchiveLocation is joined without a separator, so it must end with one.
+        Dim zipFileName2 As String = My.Settings.ZipArchiveLocation & txtProfileName1.Text & "_" & dtNowFormat2 & ".zip"
+        If chkStaging.Checked Then
+            ProfileZipContent = lstProfiles.FocusedItem.SubItems(2).Text
+        End If
+        ' Checked after staging, so production wins when both boxes are ticked.
+        If chkProduction.Checked Then
+            ProfileZipContent = lstProfiles.FocusedItem.SubItems(3).Text
+        End If
+        Dim zipContentLocation2 As String = ProfileZipContent
+        If chkProduction.Checked = False And chkStaging.Checked = False Then
+            Dim msg, title As String
+            msg = "You must select to publish to Staging or Production."
+            title = "Publishing Assistant"
+            MsgBox(msg, MsgBoxStyle.Exclamation, title)
+            Me.Cursor = Cursors.Default
+            Exit Sub
+        End If
+        BackgroundWorker3.ReportProgress(35)
+
+        lblPublishProgress.Text = "Archiving existing published content... please wait."
+        If Not System.IO.Directory.Exists(My.Settings.ZipArchiveLocation) Then
+            System.IO.Directory.CreateDirectory(My.Settings.ZipArchiveLocation)
+        End If
+        ' The archive is made before the target is cleared; if zipping fails, the clear below
+        ' does not run.
+        System.IO.Compression.ZipFile.CreateFromDirectory(zipContentLocation2, zipFileName2)
+        lblPublishProgress.Text = "Finsihed archiving... publishing new content..."
+        lblProgressPercent.Text = "Archiving existing content..."
+        BackgroundWorker3.ReportProgress(50)
+        DeleteDirectory(ProfileZipContent & "\*.*")
+        BackgroundWorker3.ReportProgress(60)
+L0:
+        'Loop through copying content to the destination web server.
+        If Not Directory.Exists(ProfileZipContent) Then
+            System.IO.Directory.CreateDirectory(ProfileZipContent)
+        End If
+        ' Overwrite is on for both files and folders, so existing names in the target are
+        ' replaced.
+        For Each fi As System.IO.FileSystemInfo In sourceDirectory2.GetFileSystemInfos()
+            Dim dest As String = Path.Combine(ProfileZipContent, fi.Name)
+            ' now check whether its a file or a folder and take action accordingly
+            If TypeOf fi Is System.IO.FileInfo Then System.IO.File.Copy(fi.FullName, dest, True) Else My.Computer.FileSystem.CopyDirectory(fi.FullName, dest, True)
+        Next
+        Dim strProfile = txtProfileName1.Text
+        Dim strTargetLoc = ""
+        If chkStaging.Checked Then
+            strTargetLoc = txtProfileStagingLoc1.Text
+        ElseIf chkProduction.Checked Then
+            strTargetLoc = txtProfilePubLoc1.Text
+        End If
+        lblPublishProgress.Visible = False
+        BackgroundWorker3.ReportProgress(100)
+
+' Normal completion also falls through to here, with Err.Number 0.
+L1:
+        Select Case Err.Number
+            Case 0, 20
+                Resume Next
+            ' Only asked when zip output is ticked; choosing Yes clears the target and resumes
+            ' copying at L0 with no archive made.
+            Case 57
+                If chkZipOutput.Checked Then
+                    Dim style As MsgBoxStyle
+                    Dim title, msg As String
+                    Dim mymsg As MsgBoxResult
+                    msg = "Your selected output folder (" & zipContentLocation2 & ") could not be located for archiving." & vbCrLf & "Do you want to continue?"
+                    title = "Zip Archive - Location not found"
+                    style = MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Critical
+                    mymsg = MsgBox(msg, style, title)
+                    If mymsg = vbYes Then
+                        'Automatically go to the next pass ignoring the error.
+                        DeleteDirectory(ProfileZipContent & "\*.*")
+                        Resume L0
+                    ElseIf mymsg = vbNo Then
+                    End If
+                End If
+            Case 91
+                Dim style As MsgBoxStyle
+                Dim title, msg As String
+                Dim mymsg As MsgBoxResult
+                msg = "You must select a profile."
+                title = "Publishing Assistant"
+                style = MsgBoxStyle.OkOnly
+                mymsg = MsgBox(msg, style, title)
+                If mymsg = vbOK Then
+                End If
+            Case Else
+                Dim strErrMsg As String
+                strErrMsg = Err.Number & ": " & Err.Description
+                MsgBox(strErrMsg, MsgBoxStyle.OkOnly)
+                Exit Select
+        End Select
+    End Sub
+
+    Private Sub BackgroundWorker3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
+        'Alert the user that the process is complete.
+        Dim strProfile As String = txtProfileName1.Text
+        Dim strTargetLoc As String = ""
+        If chkStaging.Checked Then
+            strTargetLoc = txtProfileStagingLoc1.Text
+        ElseIf chkProduction.Checked Then
+            strTargetLoc = txtProfilePubLoc1.Text
+        End If
+        ' Hides the progress bar and, below, resets the cursor set at the start of DoWork.
+        ProgressBar1.Visible = False
+        MsgBox(strProfile & " has been successfully published to: " & vbCrLf & strTargetLoc & "!", MsgBoxStyle.OkOnly)
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub BackgroundWorker3_ProgressChanged(sender As Object, e As ProgressChangedEventArgs) Handles BackgroundWorker3.ProgressChanged
+        ProgressBar1.Value = e.ProgressPercentage
+
+    End Sub
+
+End Class
