@@ -1256,7 +1256,7 @@ errHandler:
     End Sub
 
     Private Sub btnRunDitavalWizard_Click(sender As Object, e As EventArgs) Handles btnRunDitavalWizard.Click
-        frmDitavalWizard.Show()
+        frmDitavalCreator.Show()
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked

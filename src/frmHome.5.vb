@@ -309,7 +309,7 @@ Err_Handler:
 
 
     Private Sub btnRunDitavalWizard_Click(sender As Object, e As EventArgs) Handles btnRunDitavalWizard.Click
-        frmDitavalWizard.Show()
+        frmDitavalCreator.Show()
     End Sub
 
 

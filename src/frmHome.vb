@@ -79,6 +79,7 @@ Partial Public Class frmHome
     ''' </summary>
     Private Shared MouseDwnX As Integer
     Private Shared MouseDwnY As Integer
+    Private Shared IsFormBeingDragged As Boolean
     ''' <summary>
     ''' A Shared Boolean starts as False and keeps its value for the life of the process. Opening a
     ''' new frmHome does not reset it, so code that needs a clean start must clear it itself.
@@ -91,5 +92,7 @@ Partial Public Class frmHome
     ''' </summary>
     Private Shared BadLocationOfConvertFiles As Boolean
     Private Shared ErrorsInCheckingFolders As Boolean
+
+    Private Shared UpdateLocation As String = "http://docs.example/Help/SelvoTix_Tools/RalleVan/release/setup.exe"
 
 End Class

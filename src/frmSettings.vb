@@ -263,8 +263,8 @@ ErrorHandler:
     Private Sub btnRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestart.Click
 
         'Refresh Values
-        Application.Restart()
-        Application.Exit()
+        System.Windows.Forms.Application.Restart()
+        System.Windows.Forms.Application.Exit()
 
     End Sub
 

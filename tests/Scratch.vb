@@ -1,0 +1,15 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' A fresh working folder for each test, holding the C: folder that stands in for drive C.
+''' </summary>
+Public Module Scratch
+
+    Public Function NewFolder() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "rallevan-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(folder, "C:", "temp"))
+        Environment.CurrentDirectory = folder
+        Return folder
+    End Function
+
+End Module
