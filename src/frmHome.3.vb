@@ -277,6 +277,10 @@ Partial Public Class frmHome
         ' Centering comes last so it uses the final 800 x 550 size.
         CenterToScreen() 'Load the form in the center of the screen
 
+        If My.Settings.OnStartup_CheckUpdates = "Yes" Then
+            CheckForAllUpdates()
+        End If
+
 
     End Sub
     'Checks for updates of the DITA-OT installer and of this tool.

@@ -330,7 +330,7 @@ Err_Handler:
 
     End Sub
 
-    Private Sub StripStatusCheckUpdate_Click(sender As Object, e As EventArgs)
+    Private Sub StripStatusCheckUpdate_Click(sender As Object, e As EventArgs) Handles StripStatusVersion.Click
 
         'tools update panel should appear in the container panel at the top of the home panel.
 
