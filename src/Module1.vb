@@ -29,7 +29,20 @@ Module Module1
         Form1.grpDITAOTUpdates.Size = New Size(471, 186)
     End Sub
 
+    ''' <summary>
+    ''' Deletes the named section, or the one named key, where SaveSetting writes it, and does
+    ''' nothing when that is not there.
+    ''' </summary>
     Public Sub DeleteSetting(ByVal AppName As String, Optional ByVal Section As String = vbNullString, Optional ByVal Key As String = vbNullString)
+        Dim path As String = "Software\VB and VBA Program Settings\" & AppName
+        If Section <> "" Then path &= "\" & Section
+        If Key = "" Then
+            Registry.CurrentUser.DeleteSubKeyTree(path, False)
+        Else
+            Using sectionKey As RegistryKey = Registry.CurrentUser.OpenSubKey(path, True)
+                If sectionKey IsNot Nothing Then sectionKey.DeleteValue(Key, False)
+            End Using
+        End If
     End Sub
 
     Private Sub DoesFormKeyExist()
