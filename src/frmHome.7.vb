@@ -402,6 +402,7 @@ Partial Public Class frmHome
                 Dim ResponseReader As New IO.StreamReader(Resp.GetResponseStream())
                 ' Read the response stream to the end; web site content.
                 Dim strWebResp As String = ResponseReader.ReadToEnd()
+                Resp.Close()
                 'Get current version from the assembly and see if it matches the content of strWebResp
                 Dim currentVersion As String = Application.ProductVersion
                 'Check for changes
@@ -453,6 +454,7 @@ Partial Public Class frmHome
                 Dim ResponseReader As New IO.StreamReader(Resp.GetResponseStream())
                 ' Read the response stream to the end; web site content.
                 Dim strWebResp As String = ResponseReader.ReadToEnd()
+                Resp.Close()
                 'Get current version from the assembly and see if it matches the content of strWebResp
                 Dim currentVersion As String = Application.ProductVersion
                 'Check for changes

@@ -1595,7 +1595,7 @@ Partial Class frmHome
         '
         'GroupBox13
         '
-        Me.GroupBox13.Controls.Add(Me.pnlSidebarDITAToolsUpdate)
+        Me.Controls.Add(Me.pnlSidebarDITAToolsUpdate)
         Me.GroupBox13.Controls.Add(Me.LinkLabel4)
         Me.GroupBox13.Controls.Add(Me.PictureBox19)
         Me.GroupBox13.Font = New System.Drawing.Font("Segoe UI", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
