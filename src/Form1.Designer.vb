@@ -877,7 +877,6 @@ Partial Class Form1
         '
         'mnuTips
         '
-        Me.mnuTips.Enabled = False
         Me.mnuTips.Name = "mnuTips"
         Me.mnuTips.Size = New System.Drawing.Size(162, 22)
         Me.mnuTips.Text = "Tips"

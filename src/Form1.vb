@@ -98,6 +98,7 @@ Public Class Form1
         Top = screenHeight / 2 - (Height / 2)
         Left = screenWidth / 2 - (Width / 2)
 
+        If varShowTips = 1 Then frmTips.Show(Me)
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
@@ -237,6 +238,7 @@ Public Class Form1
         End With
         pnlInstaller.Visible = False
         pnlConvert.Visible = False
+        pnlDitaval.Visible = False
     End Sub
 
     ' *** TOOL PANEL DESCRIPTIONS BELOW ***
@@ -249,6 +251,7 @@ Public Class Form1
     Private Sub flwToolSelector_MouseHover(sender As Object, e As EventArgs) Handles flwToolSelector.MouseHover
         pnlInstallerDesc.Visible = False
         pnlConvertDesc.Visible = False
+        pnlDitavalWiz.Visible = False
     End Sub
 
     Private Sub btnContentConverter_MouseHover(sender As Object, e As EventArgs) Handles btnContentConverter.MouseHover

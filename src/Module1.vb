@@ -13,9 +13,9 @@ Module Module1
             Select Case frmToLoad ' load the appropriate form
 
                 Case "Form1" ' form1 was the startup form
-                    Application.Run(New Form1)
+                    Application.Run(Form1)
                 Case "FormHome"
-                    Application.Run(New frmHome)
+                    Application.Run(frmHome)
 
             End Select
         End Sub

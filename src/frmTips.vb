@@ -9,6 +9,7 @@ Public Class frmTips
         Me.Height = 247
 
         TextBox1.SelectionStart = 0
+        chkShowOnStartup.Checked = (GetSetting("SelvoTix DITA Tools", "Tips", "Startup") = "1")
 
         ' Set focus on check box so cursor is not in text by default. Cursor being in principal textbox shifts the text a little 
         chkShowOnStartup.Focus()
