@@ -88,6 +88,7 @@ Partial Class frmHelp
         Me.Controls.Add(Me.WebBrowser1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "frmHelp"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "SelvoTix DITA Tools - Help"
         CType(Me.picHeader, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picFooter, System.ComponentModel.ISupportInitialize).EndInit()

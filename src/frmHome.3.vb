@@ -429,6 +429,7 @@ Partial Public Class frmHome
             .Location = New Point(Me.Width - pnlSidebarConvert.Width - 1, intTopOfPanels)
             .Height = intHeightOfPanels
             .Visible = True 'Show the Options panel that alters with main menu buttons.
+            .BringToFront()
         End With
         'Display Main PANEL
         picGreenIcon.Image = ImageList1.Images(0)  'Setting the Green icon on the main panel with selected image

@@ -657,7 +657,7 @@ Err_Handler:
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub LinkLearnMoreDITAOT_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLearnMoreDITAOT_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel6.LinkClicked
         Process.Start(Help_LearnMoreDITAOT)
     End Sub
 
