@@ -109,6 +109,7 @@ Public Class Form1
                 .TextAlign = HorizontalAlignment.Right
                 .ForeColor = Color.Red
             End With
+            CancelStatus = True
             Exit Sub
         Else
             Call ChangeFileExtensions()
@@ -316,7 +317,7 @@ Public Class Form1
                 picWaitLoader.Visible = False
                 lblPleaseWait.Visible = False
                 ToolStripProgressBar1.Visible = False
-                dlgConversionComplete.ShowDialog()
+                If CancelStatus = False Then dlgConversionComplete.ShowDialog()
             End If
         End If
     End Sub
@@ -718,13 +719,13 @@ errHandler:
         '   DONE FIXING SOME REFERENCES TO IMAGES IN THE XML PROLOG
 
 
-        Dim strditaTopic As String = "href=""../topics/"""
+        Dim strditaTopic As String = "href=""../topics/"
         Dim strxmlTopic As String = "type=""topic"" href="""
-        Dim strditaConcept As String = "href=""../concepts/"""
+        Dim strditaConcept As String = "href=""../concepts/"
         Dim strxmlConcept As String = "type=""concept"" href="""
-        Dim strditaTask As String = "href=""../tasks/"""
+        Dim strditaTask As String = "href=""../tasks/"
         Dim strxmlTask As String = "type=""task"" href="""
-        Dim strditaReference As String = "href=""../references/"""
+        Dim strditaReference As String = "href=""../references/"
         Dim strxmlReference As String = "type=""reference"" href="""
         Dim strConrefs As String = "conref=""../conrefs/"
         Dim strConrefsRemoveLocation As String = "conref="""

@@ -179,26 +179,8 @@ DidntWork:
             picWaitLoader.Visible = True
             lblPleaseWait.Visible = True
             '
+            ' A missing location is reported by BackgroundWorker1_RunWorkerCompleted.
             BackgroundWorker1.RunWorkerAsync()
-            '
-            If BadLocationOfConvertFiles = True Then
-                'Hide the time remaining pic loader
-                picWaitLoader.Visible = False
-                ' Hide the wait indicator shown just above, since no work will be done.
-                lblPleaseWait.Visible = False
-                MsgBox("You must select the location of the files to convert.", MsgBoxStyle.Exclamation)
-                With txtLocationOfConvertFiles
-                    ' This text must stay identical to the string tested in
-                    ' BackgroundWorker1_DoWork. That test is what makes the worker treat the
-                    ' prompt as "no location selected".
-                    .Text = "Select the location of the files to convert.  -->"
-                    .TextAlign = HorizontalAlignment.Right
-                    .ForeColor = Color.Red
-                End With
-                ' Move focus to the browse button so the next step is obvious.
-                btnSelectConvertFileLocation.Focus()
-                btnBeginConversion.Enabled = True
-            End If
             '
         ElseIf CancelStatus = False Then
             Exit Sub
@@ -647,15 +629,16 @@ DidntWork:
         Next fileName
         '
         '
-        Dim oldFilePathToTopics As String = "href=""../topics/"""
+        Dim oldFilePathToTopics As String = "href=""../topics/"
         Dim newFilePathToTopics As String = "type=""topic"" href="""
-        Dim oldFilePathToConcepts As String = "href=""../concepts/"""
+        Dim oldFilePathToConcepts As String = "href=""../concepts/"
         Dim newFilePathToConcepts As String = "type=""concept"" href="""
-        Dim oldFilePathToTasks As String = "href=""../tasks/"""
+        Dim oldFilePathToTasks As String = "href=""../tasks/"
         Dim newFilePathToTasks As String = "type=""task"" href="""
-        Dim oldFilePathToReferences As String = "href=""../references/"""
+        Dim oldFilePathToReferences As String = "href=""../references/"
         Dim newFilePathToReferences As String = "type=""reference"" href="""
-        ' This pattern has no closing quote, so it matches any conref into the conrefs folder.
+        ' Like the href patterns, this has no closing quote, so it matches any conref into the
+        ' conrefs folder.
         ' Together with the .dita# replacement below, conref="../conrefs/shared.dita#c1/p1"
         ' becomes conref="shared.xml#c1/p1".
         Dim oldConref As String = "conref=""../conrefs/"

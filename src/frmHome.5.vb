@@ -180,6 +180,7 @@ Err_Handler:
             sw.WriteLine(sfoutput)
             sw.Close()
         Next eachFile
+        Exit Sub
 
 Err_Handler:
         Select Case Err.Number
@@ -262,7 +263,23 @@ Err_Handler:
             picWaitLoader.Visible = False
             lblPleaseWait.Visible = False
 
-            dlgConversionComplete.ShowDialog()
+            ' DoWork sets this flag when no location was given; it is read once the worker is done.
+            If BadLocationOfConvertFiles = True Then
+                BadLocationOfConvertFiles = False
+                MsgBox("You must select the location of the files to convert.", MsgBoxStyle.Exclamation)
+                With txtLocationOfConvertFiles
+                    ' This text must stay identical to the string tested in
+                    ' BackgroundWorker1_DoWork. That test is what makes the worker treat the
+                    ' prompt as "no location selected".
+                    .Text = "Select the location of the files to convert.  -->"
+                    .TextAlign = HorizontalAlignment.Right
+                    .ForeColor = Color.Red
+                End With
+                ' Move focus to the browse button so the next step is obvious.
+                btnSelectConvertFileLocation.Focus()
+            Else
+                dlgConversionComplete.ShowDialog()
+            End If
 
         End If
 
@@ -597,21 +614,6 @@ Err_Handler:
 
             ' Start the asynchronous operation.
             BackgroundWorker1.RunWorkerAsync()
-
-
-            'verify that the checkfoldersandfiles didn't send a cancel
-            If BadLocationOfConvertFiles = True Then
-                picWaitLoader.Visible = False
-                lblPleaseWait.Visible = False
-                MsgBox("You must select the location of the files to convert.", MsgBoxStyle.Exclamation)
-                With txtLocationOfConvertFiles
-                    .Text = "Select the location of the files to convert.  -->"
-                    .TextAlign = HorizontalAlignment.Right
-                    .ForeColor = Color.Red
-                End With
-                btnSelectConvertFileLocation.Focus()
-                btnBeginConversion.Enabled = True
-            End If
 
         Else
             Exit Sub
