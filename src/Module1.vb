@@ -15,7 +15,7 @@ Module Module1
                 Case "Form1" ' form1 was the startup form
                     Application.Run(New Form1)
                 Case "FormHome"
-                    Application.Run(New frmHome)
+                    Application.Run(frmHome)
 
             End Select
         End Sub

@@ -400,7 +400,7 @@ ErrHandler:
             txtDevFolder.Text = fd.SelectedPath
         End If
 
-        My.Settings.DITAOTLocation = txtDevFolder.Text
+        My.Settings.DevFolderLocation = txtDevFolder.Text
 
     End Sub
 
