@@ -1,0 +1,228 @@
+''' <summary>
+''' Content Prep conversion in frmHome (job 4) and Form1 (job 17), and the rules the conversion
+''' rests on.
+''' </summary>
+Public Class ContentPrepTests
+
+    Private Const Header As String = "<?xml version=""1.0""?>" & vbLf &
+        "<!DOCTYPE topic PUBLIC ""-//OASIS//DTD DITA Topic//EN"" ""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd"">" & vbLf
+
+    ''' <summary>
+    ''' A content folder with the seven subfolders (less those named), links of every kind, the
+    ''' generic ids, a topic named like a concept, a read-only reference and a map: 9 files.
+    ''' </summary>
+    Private Shared Function MakeContent(ParamArray leftOut() As String) As String
+        Dim root = Path.Combine(Scratch.NewFolder(), "content")
+        Dim files As New Dictionary(Of String, String) From {
+            {"concepts/intro.dita", Header & "<topic id=""conceptId""><title>Intro</title><body>" &
+                "<xref href=""../concepts/overview.dita""/><xref href=""../topics/general.dita""/>" &
+                "<xref href=""../tasks/install.dita#taskId""/><xref href=""../references/params.dita""/>" &
+                "<p conref=""../conrefs/shared.dita#shared/warn""/><image href=""../images/fig.png""/></body></topic>"},
+            {"concepts/overview.dita", Header & "<topic id=""conceptId""><title>Concept overview</title><body/></topic>"},
+            {"topics/overview.dita", Header & "<topic id=""conceptId""><title>Topic overview</title><body/></topic>"},
+            {"topics/general.dita", Header & "<topic id=""conceptId""><title>General</title><body/></topic>"},
+            {"tasks/install.dita", "<task id=""taskId""><taskbody><xref href=""../concepts/intro.dita""/></taskbody></task>"},
+            {"references/params.dita", "<reference id=""referenceId""><refbody/></reference>"},
+            {"conrefs/shared.dita", "<topic id=""shared""><body><p id=""warn"">conceptId</p></body></topic>"},
+            {"images/fig.png", "PNG"},
+            {"maps/guide.ditamap", "<map><topicref href=""../concepts/intro.dita""/><topicref href=""../topics/general.dita""/>" &
+                "<topicref href=""../tasks/install.dita""/><topicref href=""../references/params.dita""/></map>"}}
+        For Each entry In files
+            If leftOut.Contains(entry.Key.Split("/"c)(0)) Then Continue For
+            Dim file = Path.Combine(root, entry.Key)
+            Directory.CreateDirectory(Path.GetDirectoryName(file))
+            IO.File.WriteAllText(file, entry.Value)
+        Next
+        If IO.File.Exists(Path.Combine(root, "references/params.dita")) Then
+            IO.File.SetAttributes(Path.Combine(root, "references/params.dita"), FileAttributes.ReadOnly)
+        End If
+        Return root
+    End Function
+
+    Private Shared Function Names(folder As String) As String()
+        Return Directory.GetFiles(folder).Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f).ToArray()
+    End Function
+
+    Private Shared Function Text(root As String, file As String) As String
+        Return IO.File.ReadAllText(Path.Combine(root, file))
+    End Function
+
+    ''' <summary>Answers the completion dialog, keeping its count line; presses any other box's first button.</summary>
+    Private Shared Function Completion(prepared As List(Of String)) As Action(Of Form)
+        Return Sub(box)
+                   Dim done = TryCast(box, dlgConversionComplete)
+                   If done Is Nothing Then
+                       Dialogs.Buttons(box).First().PerformClick()
+                   Else
+                       prepared.Add(done.lblFilesPrepared.Text)
+                       done.OK_Button.PerformClick()
+                   End If
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub ConvertPreparesTheFolderAndReportsTheCount()
+        Dim root = MakeContent()
+        Dim prepared As New List(Of String)
+        Using home As New frmHome
+            home.Show()
+            home.btnContentConvert.PerformClick()
+            home.txtLocationOfConvertFiles.Text = root
+            Using d As New Dialogs("OK", Completion(prepared), Completion(prepared))
+                home.btnBeginConversion.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() prepared.Count > 0))
+                Assert.Contains("Topics = 2" & vbCrLf & "___________________________" & vbCrLf & "Total Files = 9", d.Seen(0))
+                Assert.Equal(2, d.Seen.Count)
+            End Using
+            Assert.Equal({"Number of files prepared: 9"}, prepared)
+            Assert.True(home.btnBeginConversion.Enabled)
+        End Using
+        Assert.Equal({"general", "intro", "overview", "overview_dup"}, Names(root & "/concepts"))
+        Assert.False(Directory.Exists(root & "/topics"))
+        Assert.Equal({"install"}, Names(root & "/tasks"))
+        Assert.Contains("<xref type=""concept"" href=""overview.xml""/>", Text(root, "concepts/intro"))
+        Assert.Contains("<topicref type=""concept"" href=""general.xml""/>", Text(root, "maps/guide.ditamap"))
+        Assert.Equal(0, IO.File.GetAttributes(root & "/references/params") And FileAttributes.ReadOnly)
+    End Sub
+
+    <Fact>
+    Public Sub GoButtonCancelledInTheCountBoxOnlyCreatesTheMissingFolders()
+        Dim root = MakeContent("topics", "images")
+        Using home As New frmHome
+            home.Show()
+            home.btnContentConvert.PerformClick()
+            home.txtLocationOfConvertFiles.Text = root
+            ' Every panel handler hides the Go button and nothing shows it, so the test does.
+            home.btnGoContentPrep.Visible = True
+            Using d As New Dialogs("Cancel")
+                home.btnGoContentPrep.PerformClick()
+                Assert.Contains("Images = 0", d.Seen.Single())
+                Assert.Contains("Total Files = 6", d.Seen.Single())
+            End Using
+            Assert.False(home.BackgroundWorker1.IsBusy)
+            Assert.True(home.btnBeginConversion.Enabled)
+        End Using
+        Assert.Empty(Directory.GetFiles(root & "/topics"))
+        Assert.Empty(Directory.GetFiles(root & "/images"))
+        Assert.Equal({"intro.dita", "overview.dita"}, Names(root & "/concepts"))
+    End Sub
+
+    <Fact>
+    Public Sub Form1ConvertsWithItsOwnCopyOfThePipeline()
+        Dim root = MakeContent()
+        Dim prepared As New List(Of String)
+        Using older As New Form1
+            older.Show()
+            older.btnContentConverter.PerformClick()
+            older.txtLocationOfConvertFiles.Text = root
+            Using d As New Dialogs("OK", Completion(prepared), Completion(prepared))
+                older.btnBeginConversion.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() prepared.Count > 0))
+                Assert.Contains("Total Files = 9", d.Seen(0))
+                Assert.Equal(2, d.Seen.Count)
+            End Using
+        End Using
+        Assert.Equal({"Number of files prepared: 9"}, prepared)
+        Assert.Equal({"general", "intro", "overview", "overview_dup"}, Names(root & "/concepts"))
+        Assert.Contains("<xref type=""concept"" href=""overview.xml""/>", Text(root, "concepts/intro"))
+        Assert.Contains("<topicref type=""topic"" href=""general.xml""/>", Text(root, "maps/guide.ditamap"))
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyLocationIsRefusedWithoutTheCompletionDialog()
+        Scratch.NewFolder()
+        Const Refusal As String = "You must select the location of the files to convert."
+        Using home As New frmHome
+            home.Show()
+            home.btnContentConvert.PerformClick()
+            home.txtLocationOfConvertFiles.Text = ""
+            Using d As New Dialogs("OK", "OK")
+                home.btnBeginConversion.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() d.Seen.Count > 0 AndAlso Not home.BackgroundWorker1.IsBusy))
+                Application.DoEvents()
+                Assert.Equal({Refusal}, d.Seen)
+            End Using
+            Assert.Equal("Select the location of the files to convert.  -->", home.txtLocationOfConvertFiles.Text)
+            Assert.True(home.btnBeginConversion.Enabled)
+        End Using
+        Using older As New Form1
+            older.Show()
+            older.btnContentConverter.PerformClick()
+            older.txtLocationOfConvertFiles.Text = ""
+            older.btnBeginConversion.PerformClick()
+            ' Form1's worker shows the refusal from its own thread.
+            Assert.Equal(Refusal, WorkerBox.Answer("OK"))
+            Using d As New Dialogs("OK")
+                Assert.True(Dialogs.WaitFor(Function() Not older.BackgroundWorker1.IsBusy))
+                Application.DoEvents()
+                Assert.Empty(d.Seen)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExtensionsReadOnlyAndGenericIds()
+        Dim root = MakeContent()
+        Using home As New frmHome
+            home.txtLocationOfConvertFiles.Text = root
+            home.ChangeFileExtensions()
+            Assert.Equal({"general.xml", "overview.xml"}, Names(root & "/topics"))
+            Assert.Equal({"shared.xml"}, Names(root & "/conrefs"))
+            Assert.Equal({"guide.ditamap"}, Names(root & "/maps"))
+            Assert.Equal({"fig.png"}, Names(root & "/images"))
+            home.RemoveReadOnlyStatus()
+            Assert.Equal(0, IO.File.GetAttributes(root & "/references/params.xml") And FileAttributes.ReadOnly)
+            home.ReplaceGenericTopicId()
+        End Using
+        Assert.Contains("<topic id=""intro"">", Text(root, "concepts/intro.xml"))
+        Assert.Contains("<task id=""install"">", Text(root, "tasks/install.xml"))
+        Assert.Contains("<reference id=""params"">", Text(root, "references/params.xml"))
+        Assert.Contains("<topic id=""general"">", Text(root, "topics/general.xml"))
+        Assert.Contains("<p id=""warn"">shared</p>", Text(root, "conrefs/shared.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub ContentAndDitamapRewritesDropTheFolderPaths()
+        Dim root = MakeContent()
+        Using home As New frmHome
+            home.txtLocationOfConvertFiles.Text = root
+            home.ChangeFileExtensions()
+            home.ProcessContentFiles()
+            Using d As New Dialogs("OK")
+                home.ProcessDitamaps()
+                Assert.Empty(d.Seen)
+            End Using
+        End Using
+        Dim intro = Text(root, "concepts/intro.xml")
+        Assert.Contains("<!DOCTYPE concept PUBLIC ""-//OASIS//DTD DITA Topic//EN"" concept.dtd>", intro)
+        Assert.Contains("<concept id=""conceptId""><title>Intro</title><conbody>", intro)
+        Assert.Contains("<xref type=""concept"" href=""overview.xml""/><xref type=""topic"" href=""general.xml""/>" &
+                        "<xref type=""task"" href=""install.xml#taskId""/><xref type=""reference"" href=""params.xml""/>" &
+                        "<p conref=""shared.xml#shared/warn""/><image href=""fig.png""/></conbody></concept>", intro)
+        Assert.Contains("<taskbody><xref type=""concept"" href=""intro.xml""/></taskbody>", Text(root, "tasks/install.xml"))
+        Assert.Contains("<map><topicref type=""concept"" href=""intro.xml""/><topicref type=""concept"" href=""general.xml""/>" &
+                        "<topicref type=""task"" href=""install.xml""/><topicref type=""reference"" href=""params.xml""/></map>",
+                        Text(root, "maps/guide.ditamap"))
+    End Sub
+
+    <Fact>
+    Public Sub TopicsMoveIntoConceptsWithDupForATakenNameThenXmlIsRemoved()
+        Dim root = MakeContent()
+        Using home As New frmHome
+            home.txtLocationOfConvertFiles.Text = root
+            home.ChangeFileExtensions()
+            home.MoveAllTopicFiles()
+            Assert.False(Directory.Exists(root & "/topics"))
+            Assert.Equal({"general.xml", "intro.xml", "overview.xml", "overview_dup.xml"}, Names(root & "/concepts"))
+            Assert.Contains("Concept overview", Text(root, "concepts/overview.xml"))
+            Assert.Contains("Topic overview", Text(root, "concepts/overview_dup.xml"))
+            home.RemoveXmlExtensions()
+        End Using
+        Assert.Equal({"general", "intro", "overview", "overview_dup"}, Names(root & "/concepts"))
+        Assert.Equal({"shared"}, Names(root & "/conrefs"))
+        Assert.Equal({"params"}, Names(root & "/references"))
+        Assert.Equal({"install"}, Names(root & "/tasks"))
+        Assert.Equal({"guide.ditamap"}, Names(root & "/maps"))
+    End Sub
+
+End Class

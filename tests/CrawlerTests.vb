@@ -1,0 +1,119 @@
+Imports F = RalleVan.My.MyProject
+
+''' <summary>
+''' The Map Crawler (job 5), opened from the Content Prep panel of the main window as the program
+''' runs it: the default instance of frmHome.
+''' </summary>
+Public Class CrawlerTests
+
+    ''' <summary>A dev folder whose map references found and missing files of every kind.</summary>
+    Private Shared Function MakeDev(work As String) As String
+        Dim dev = Path.Combine(work, "dev")
+        Dim files As New Dictionary(Of String, String) From {
+            {"concepts/c1.dita", "<concept id=""c1""><image href=""../images/p1.png""/></concept>"},
+            {"tasks/t1.dita", "<task id=""t1""><image href=""../images/gone.png""/></task>"},
+            {"topics/g1.dita", "<topic id=""g1""/>"},
+            {"references/r1.dita", "<reference id=""r1""/>"},
+            {"images/p1.png", "P1"},
+            {"images/unused.png", "P2"},
+            {"maps/dev.ditamap", "<map><topicref href=""../concepts/c1.dita""><topicref href=""../concepts/nothere.dita""/></topicref>" &
+                "<topicref href=""../tasks/t1.dita""/><topicref href=""../topics/g1.dita""/><topicref href=""../references/r1.dita""/>" &
+                "<topicref href=""../references/rgone.dita""/></map>"}}
+        For Each entry In files
+            Dim file = Path.Combine(dev, entry.Key)
+            Directory.CreateDirectory(Path.GetDirectoryName(file))
+            IO.File.WriteAllText(file, entry.Value)
+        Next
+        Return dev
+    End Function
+
+    <Fact>
+    Public Sub CollectCopiesAndListsFoundAndMissingFilesAndKeepsTheDevFolder()
+        Dim work = Scratch.NewFolder()
+        Dim dev = MakeDev(work)
+        Dim load = Path.Combine(work, "load")
+        Directory.CreateDirectory(load)
+        Dim home = F.Forms.frmHome
+        Try
+            home.Show()
+            home.btnContentConvert.PerformClick()
+            home.txtLocationOfConvertFiles.Text = load
+            Using d As New Dialogs("OK")
+                home.btnSelectConvertFileLocation.PerformClick()
+            End Using
+            home.btnContentCrawler.PerformClick()
+            Dim crawler = F.Forms.frmContentCrawler
+            crawler.txtDevFolder.Text = dev
+            Using d As New Dialogs("OK")
+                crawler.btnBrowseDevFolder.PerformClick()
+            End Using
+            crawler.txtDitamap.Text = Path.Combine(dev, "maps", "dev.ditamap")
+            crawler.btnCollectContent.PerformClick()
+            ' DoWork fills the list and grid from its own thread, then shows its closing box there.
+            WorkerBox.Answer("OK")
+            Assert.True(Dialogs.WaitFor(Function() Not crawler.BackgroundWorker1.IsBusy))
+
+            Dim found = Path.Combine(dev, "concepts", "c1.dita").Replace("/", "\")
+            Dim rows = crawler.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
+                Select(Function(r) CStr(r.Cells(0).Value) & "," & CStr(r.Cells(1).Value)).ToArray()
+            Assert.Equal({"Processed," & found,
+                          "File not found," & dev & "/concepts/nothere.dita",
+                          "Processed," & found.Replace("concepts\c1.dita", "tasks\t1.dita"),
+                          "Processed," & found.Replace("concepts\c1.dita", "topics\g1.dita"),
+                          "Processed," & found.Replace("concepts\c1.dita", "references\r1.dita"),
+                          "File not found," & dev & "/references/rgone.dita",
+                          "Processed," & found.Replace("concepts\c1.dita", "images\p1.png"),
+                          "File not found," & dev & "/images/gone.png"}, rows)
+            For Each copied In {"maps/dev.ditamap", "concepts/c1.dita", "tasks/t1.dita", "topics/g1.dita", "references/r1.dita", "images/p1.png"}
+                Assert.True(IO.File.Exists(Path.Combine(load, copied)), copied)
+            Next
+            Assert.False(IO.File.Exists(Path.Combine(load, "images/unused.png")))
+            Dim log = Path.Combine(load, "ContentPrepLog_" & DateString)
+            Assert.Equal({"File Status,Path and Filename"}.Concat(rows), IO.File.ReadAllLines(log & ".csv"))
+
+            Try
+                crawler.Button3.PerformClick()
+            Catch ex As ComponentModel.Win32Exception
+                ' The list is written first; opening it with Process.Start fails under mono.
+            End Try
+            Assert.Equal(crawler.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text), IO.File.ReadAllLines(log & ".txt"))
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(crawler.PictureBox1, {EventArgs.Empty})
+            Assert.Equal(1170, crawler.Width)
+
+            crawler.Button2.PerformClick()
+            home.btnContentCrawler.PerformClick()
+            Assert.Equal(dev, F.Forms.frmContentCrawler.txtDevFolder.Text)
+        Finally
+            F.Forms.frmContentCrawler.Close()
+            home.Close()
+        End Try
+    End Sub
+
+End Class
+
+''' <summary>
+''' Answers the modal box that a worker thread opens, pumping no messages on the test thread until
+''' it has closed (mono can crash when two threads drive the display at once). Returns its message.
+''' </summary>
+Friend Module WorkerBox
+
+    Public Function Answer(buttonText As String) As String
+        Dim box As Form = Nothing
+        Dim limit = DateTime.Now.AddSeconds(10)
+        Do Until (box IsNot Nothing AndAlso box.Visible) OrElse DateTime.Now > limit
+            Threading.Thread.Sleep(50)
+            Try
+                box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+            Catch ex As InvalidOperationException
+            End Try
+        Loop
+        Dim message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+        Dialogs.Buttons(box).First(Function(b) b.Text = buttonText).PerformClick()
+        Do While box.Visible AndAlso DateTime.Now < limit
+            Threading.Thread.Sleep(50)
+        Loop
+        Return CStr(message)
+    End Function
+
+End Module
