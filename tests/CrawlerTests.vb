@@ -1,5 +1,3 @@
-Imports F = RalleVan.My.MyProject
-
 ''' <summary>
 ''' The Map Crawler (job 5), opened from the Content Prep panel of the main window as the program
 ''' runs it: the default instance of frmHome.
@@ -33,7 +31,7 @@ Public Class CrawlerTests
         Dim dev = MakeDev(work)
         Dim load = Path.Combine(work, "load")
         Directory.CreateDirectory(load)
-        Dim home = F.Forms.frmHome
+        Dim home = Global.RalleVan.My.MyProject.Forms.frmHome
         Try
             home.Show()
             home.btnContentConvert.PerformClick()
@@ -42,7 +40,7 @@ Public Class CrawlerTests
                 home.btnSelectConvertFileLocation.PerformClick()
             End Using
             home.btnContentCrawler.PerformClick()
-            Dim crawler = F.Forms.frmContentCrawler
+            Dim crawler = Global.RalleVan.My.MyProject.Forms.frmContentCrawler
             crawler.txtDevFolder.Text = dev
             Using d As New Dialogs("OK")
                 crawler.btnBrowseDevFolder.PerformClick()
@@ -83,9 +81,9 @@ Public Class CrawlerTests
 
             crawler.Button2.PerformClick()
             home.btnContentCrawler.PerformClick()
-            Assert.Equal(dev, F.Forms.frmContentCrawler.txtDevFolder.Text)
+            Assert.Equal(dev, Global.RalleVan.My.MyProject.Forms.frmContentCrawler.txtDevFolder.Text)
         Finally
-            F.Forms.frmContentCrawler.Close()
+            Global.RalleVan.My.MyProject.Forms.frmContentCrawler.Close()
             home.Close()
         End Try
     End Sub
