@@ -40,6 +40,7 @@ Public Class frmAddDitavalFilter
         While sr.EndOfStream = False
             lbProduct.Items.Add(sr.ReadLine())
         End While
+        sr.Close()
     End Sub
 
     Private Sub OpenAudienceList()
@@ -50,6 +51,7 @@ Public Class frmAddDitavalFilter
         While sr.EndOfStream = False
             lbAudience.Items.Add(sr.ReadLine())
         End While
+        sr.Close()
     End Sub
 
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
