@@ -548,13 +548,14 @@ Err:
 
         'save the updated profiles
         Dim rtf As New RichTextBox
-        ' Each record is a "--" line followed by the name, column 1 and column 2. For example
-        ' Guide, C:\src, C:\stage is written as four lines: --, Guide, C:\src, C:\stage.
+        ' Each record is a "--" line followed by the name, source, staging and production
+        ' location, the five lines that frmHome_Load reads back.
         For Each ProfileItems In lstProfiles.Items
             rtf.AppendText("--" & vbNewLine _
                            & ProfileItems.Text & vbNewLine _
                            & ProfileItems.subitems(1).text & vbNewLine _
-                           & ProfileItems.subitems(2).text & vbNewLine)
+                           & ProfileItems.subitems(2).text & vbNewLine _
+                           & ProfileItems.subitems(3).text & vbNewLine)
         Next
         ' SaveFile replaces profiles.txt in the per-user application data folder, and an empty
         ' list leaves an empty file.
@@ -602,7 +603,8 @@ Err:
                 rtf.AppendText("--" & vbNewLine _
                                & ProfileItems.Text & vbNewLine _
                                & ProfileItems.subitems(1).text & vbNewLine _
-                               & ProfileItems.subitems(2).text & vbNewLine)
+                               & ProfileItems.subitems(2).text & vbNewLine _
+                               & ProfileItems.subitems(3).text & vbNewLine)
             Next
             rtf.SaveFile(Application.UserAppDataPath & "\profiles.txt", System.Windows.Forms.RichTextBoxStreamType.PlainText)
 

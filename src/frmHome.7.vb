@@ -10,7 +10,7 @@ Partial Public Class frmHome
         responseDeleteAllProfiles = MsgBox("This will delete all configured profiles. Do you want to continue?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Delete Profiles Confirmation")
 
         If responseDeleteAllProfiles = MsgBoxResult.Yes Then
-            lstProfiles.Clear()
+            lstProfiles.Items.Clear()
             txtProfileName1.Text = ""
             txtProfileSource1.Text = ""
             txtProfileStagingLoc1.Text = ""
