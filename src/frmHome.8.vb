@@ -41,6 +41,7 @@ Partial Public Class frmHome
             title = "Publishing Assistant"
             MsgBox(msg, MsgBoxStyle.Exclamation, title)
             Me.Cursor = Cursors.Default
+            e.Cancel = True
             Exit Sub
         End If
         BackgroundWorker3.ReportProgress(35)
@@ -55,7 +56,7 @@ Partial Public Class frmHome
         lblPublishProgress.Text = "Finsihed archiving... publishing new content..."
         lblProgressPercent.Text = "Archiving existing content..."
         BackgroundWorker3.ReportProgress(50)
-        DeleteDirectory(ProfileZipContent & "\*.*")
+        DeleteDirectory(ProfileZipContent)
         BackgroundWorker3.ReportProgress(60)
 L0:
         'Loop through copying content to the destination web server.
@@ -97,9 +98,10 @@ L1:
                     mymsg = MsgBox(msg, style, title)
                     If mymsg = vbYes Then
                         'Automatically go to the next pass ignoring the error.
-                        DeleteDirectory(ProfileZipContent & "\*.*")
+                        DeleteDirectory(ProfileZipContent)
                         Resume L0
                     ElseIf mymsg = vbNo Then
+                        e.Cancel = True
                     End If
                 End If
             Case 91
@@ -110,12 +112,14 @@ L1:
                 title = "Publishing Assistant"
                 style = MsgBoxStyle.OkOnly
                 mymsg = MsgBox(msg, style, title)
+                e.Cancel = True
                 If mymsg = vbOK Then
                 End If
             Case Else
                 Dim strErrMsg As String
                 strErrMsg = Err.Number & ": " & Err.Description
                 MsgBox(strErrMsg, MsgBoxStyle.OkOnly)
+                e.Cancel = True
                 Exit Select
         End Select
     End Sub
@@ -131,7 +135,7 @@ L1:
         End If
         ' Hides the progress bar and, below, resets the cursor set at the start of DoWork.
         ProgressBar1.Visible = False
-        MsgBox(strProfile & " has been successfully published to: " & vbCrLf & strTargetLoc & "!", MsgBoxStyle.OkOnly)
+        If Not e.Cancelled Then MsgBox(strProfile & " has been successfully published to: " & vbCrLf & strTargetLoc & "!", MsgBoxStyle.OkOnly)
         Me.Cursor = Cursors.Default
     End Sub
 
