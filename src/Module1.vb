@@ -15,9 +15,10 @@ Module Module1
                 Case "Form1" ' form1 was the startup form
                     Application.Run(New Form1)
                 Case "FormHome"
-                    Application.Run(New frmHome)
+                    Application.Run(frmHome)
 
             End Select
+            My.Settings.Save() ' keep the locations set in this run for the next start
         End Sub
     End Class
 

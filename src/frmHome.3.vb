@@ -309,6 +309,7 @@ Partial Public Class frmHome
     End Sub
 
     Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
+        My.Settings.Save() ' End skips the save in Main, so the locations are kept here
         End
     End Sub
 
