@@ -476,7 +476,6 @@ ErrorHandler:
         defaultArchiveLocation = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DITA Tools Archives\"
 
         txtZipArchiveLocation.Text = defaultArchiveLocation
-        frmHome.txtDitavalName.Text = defaultArchiveLocation
         Settings.ZipArchiveLocation = defaultArchiveLocation
 
     End Sub
