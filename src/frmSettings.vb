@@ -525,7 +525,7 @@ ErrorHandler:
         For Each foundfile As String In My.Computer.FileSystem.GetFiles(My.Settings.ZipArchiveLocation _
         , FileIO.SearchOption.SearchAllSubDirectories, "*.*")
 
-            My.Computer.FileSystem.DeleteFile(foundfile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            FileIO.FileSystem.DeleteFile(foundfile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
         Next
 
