@@ -263,6 +263,7 @@ ErrorHandler:
     Private Sub btnRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestart.Click
 
         'Refresh Values
+        My.Settings.Save() ' the restarted program reads the locations set in this run
         System.Windows.Forms.Application.Restart()
         System.Windows.Forms.Application.Exit()
 
