@@ -1,0 +1,174 @@
+Public Class PubAssistTests
+
+    ''' <summary>Shows a home window, as at start, on the Pub Assist panel.</summary>
+    Private Function OpenPubAssist() As frmHome
+        Dim home As New frmHome
+        home.Show()
+        ' The designer hides every way in; its handler is the job.
+        home.btnPublishingAssistant.Visible = True
+        home.btnPublishingAssistant.PerformClick()
+        Return home
+    End Function
+
+    Private Function ProfilesFile() As String
+        Return Path.Combine(Application.UserAppDataPath, "profiles.txt")
+    End Function
+
+    Private Sub AddProfile(home As frmHome, ParamArray fields() As String)
+        home.btnAddProfile1.PerformClick()
+        home.txtProfileName.Text = fields(0)
+        home.txtProfileSource.Text = fields(1)
+        home.txtProfileStagingLoc.Text = fields(2)
+        home.txtProfilePubLoc.Text = fields(3)
+        home.btnAddEditProfile.PerformClick()
+    End Sub
+
+    Private Sub SelectProfile(home As frmHome, index As Integer)
+        home.lstProfiles.Items(index).Focused = True
+        home.lstProfiles.Items(index).Selected = True
+    End Sub
+
+    Private Function Rows(list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ProfilesAddedUpdatedAndDeletedAreReadBackAtStart()
+        Scratch.NewFolder()
+        File.Delete(ProfilesFile())
+        Dim home = OpenPubAssist()
+        Try
+            AddProfile(home, "Guide", "/src", "/stage", "/prod")
+            AddProfile(home, "Manual", "/src2", "/stage2", "/prod2")
+            AddProfile(home, "Zeta", "/src3", "/stage3", "/prod3")
+            SelectProfile(home, 1)
+            home.btnProfileUpdate1.PerformClick()
+            home.txtProfilePubLoc.Text = "/prod2new"
+            home.btnAddEditProfile.PerformClick()
+            SelectProfile(home, 2)
+            home.btnDelSelProfile.PerformClick()
+        Finally
+            home.Close()
+        End Try
+
+        Dim restarted As New frmHome
+        restarted.Show()
+        Try
+            Assert.Equal({"Guide|/src|/stage|/prod", "Manual|/src2|/stage2|/prod2new"}, Rows(restarted.lstProfiles))
+        Finally
+            restarted.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EachEmptyFieldIsRefused()
+        Scratch.NewFolder()
+        File.Delete(ProfilesFile())
+        Dim home = OpenPubAssist()
+        Try
+            Using d As New Dialogs("OK", "OK", "OK", "OK")
+                AddProfile(home, "", "", "", "")
+                AddProfile(home, "Guide", "", "", "")
+                AddProfile(home, "Guide", "/src", "", "")
+                AddProfile(home, "Guide", "/src", "/stage", "")
+                Assert.Equal({"You must provide a name for the Profile.",
+                              "You must provide a Source location for the Profile.",
+                              "You must provide a Staging location for the Profile.",
+                              "You must provide a Production location for the Profile."}, d.Seen)
+            End Using
+            Assert.Empty(home.lstProfiles.Items)
+            Assert.False(File.Exists(ProfilesFile()))
+        Finally
+            home.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAllAsksAndKeepsTheColumnsForNewProfiles()
+        Scratch.NewFolder()
+        File.Delete(ProfilesFile())
+        Dim home = OpenPubAssist()
+        Try
+            AddProfile(home, "Guide", "/src", "/stage", "/prod")
+            Using New Dialogs("No")
+                home.btnDeleteAllProfiles.PerformClick()
+            End Using
+            Assert.Single(home.lstProfiles.Items)
+
+            Using New Dialogs("Yes")
+                home.btnDeleteAllProfiles.PerformClick()
+            End Using
+            Assert.Empty(home.lstProfiles.Items)
+            Assert.Equal("", File.ReadAllText(ProfilesFile()))
+
+            AddProfile(home, "Manual", "/src2", "/stage2", "/prod2")
+            Assert.Equal(4, home.lstProfiles.Columns.Count)
+            Assert.Equal({"Manual|/src2|/stage2|/prod2"}, Rows(home.lstProfiles))
+        Finally
+            home.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Presses Publish and waits for the worker to finish; returns the boxes shown. One more box
+    ''' than expected is answered too, so that a wrong extra box is seen rather than left open.
+    ''' </summary>
+    Private Function Publish(home As frmHome) As List(Of String)
+        Using d As New Dialogs("OK", "OK")
+            home.btnProfileGo.PerformClick()
+            Assert.True(Dialogs.WaitFor(Function() Not home.BackgroundWorker3.IsBusy))
+            Return d.Seen
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub PublishArchivesTheTargetThenMakesItHoldExactlyTheSource()
+        Dim folder = Scratch.NewFolder()
+        File.Delete(ProfilesFile())
+        Dim source = Path.Combine(folder, "src")
+        Dim staging = Path.Combine(folder, "staging")
+        Directory.CreateDirectory(Path.Combine(source, "images"))
+        File.WriteAllText(Path.Combine(source, "a.html"), "new")
+        File.WriteAllText(Path.Combine(source, "images", "p.png"), "img")
+        Directory.CreateDirectory(Path.Combine(staging, "old"))
+        File.WriteAllText(Path.Combine(staging, "old.html"), "old")
+        File.WriteAllText(Path.Combine(staging, "old", "x.txt"), "old")
+        RalleVan.My.MySettings.Default.ZipArchiveLocation = Path.Combine(folder, "archives") & "/"
+        Dim home = OpenPubAssist()
+        Try
+            AddProfile(home, "Guide", source, staging, Path.Combine(folder, "prod"))
+            SelectProfile(home, 0)
+            home.chkStaging.Checked = True
+
+            Dim seen = Publish(home)
+
+            Assert.Equal({"Guide has been successfully published to: " & vbCrLf & staging & "!"}, seen)
+            Dim zip = Assert.Single(Directory.GetFiles(Path.Combine(folder, "archives"), "Guide_*.zip"))
+            Using archive = Compression.ZipFile.OpenRead(zip)
+                Assert.Equal({"old.html", "old/x.txt"}, archive.Entries.Select(Function(en) en.FullName.Replace("\", "/")).OrderBy(Function(n) n))
+            End Using
+            Assert.Equal({"a.html", "images/p.png"}, Directory.GetFiles(staging, "*", SearchOption.AllDirectories).Select(Function(f) f.Substring(staging.Length + 1)).OrderBy(Function(n) n))
+        Finally
+            home.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PublishWithoutProfileOrTargetIsRefusedWithoutSuccessMessage()
+        Scratch.NewFolder()
+        File.Delete(ProfilesFile())
+        Dim home = OpenPubAssist()
+        Try
+            AddProfile(home, "Guide", "/src", "/stage", "/prod")
+            home.chkStaging.Checked = True
+            Assert.Equal({"You must select a profile."}, Publish(home))
+
+            SelectProfile(home, 0)
+            home.chkStaging.Checked = False
+            Assert.Equal({"You must select to publish to Staging or Production."}, Publish(home))
+        Finally
+            home.Close()
+        End Try
+    End Sub
+
+End Class
