@@ -1,7 +1,8 @@
 Public Class PubAssistTests
 
-    ''' <summary>Shows a home window, as at start, on the Pub Assist panel.</summary>
+    ''' <summary>Shows a home window, started with no profiles saved, on the Pub Assist panel.</summary>
     Private Function OpenPubAssist() As frmHome
+        File.Delete(ProfilesFile())
         Dim home As New frmHome
         home.Show()
         ' The designer hides every way in; its handler is the job.
@@ -35,7 +36,6 @@ Public Class PubAssistTests
     <Fact>
     Public Sub ProfilesAddedUpdatedAndDeletedAreReadBackAtStart()
         Scratch.NewFolder()
-        File.Delete(ProfilesFile())
         Dim home = OpenPubAssist()
         Try
             AddProfile(home, "Guide", "/src", "/stage", "/prod")
@@ -63,7 +63,6 @@ Public Class PubAssistTests
     <Fact>
     Public Sub EachEmptyFieldIsRefused()
         Scratch.NewFolder()
-        File.Delete(ProfilesFile())
         Dim home = OpenPubAssist()
         Try
             Using d As New Dialogs("OK", "OK", "OK", "OK")
@@ -86,7 +85,6 @@ Public Class PubAssistTests
     <Fact>
     Public Sub DeleteAllAsksAndKeepsTheColumnsForNewProfiles()
         Scratch.NewFolder()
-        File.Delete(ProfilesFile())
         Dim home = OpenPubAssist()
         Try
             AddProfile(home, "Guide", "/src", "/stage", "/prod")
@@ -124,7 +122,6 @@ Public Class PubAssistTests
     <Fact>
     Public Sub PublishArchivesTheTargetThenMakesItHoldExactlyTheSource()
         Dim folder = Scratch.NewFolder()
-        File.Delete(ProfilesFile())
         Dim source = Path.Combine(folder, "src")
         Dim staging = Path.Combine(folder, "staging")
         Directory.CreateDirectory(Path.Combine(source, "images"))
@@ -156,7 +153,6 @@ Public Class PubAssistTests
     <Fact>
     Public Sub PublishWithoutProfileOrTargetIsRefusedWithoutSuccessMessage()
         Scratch.NewFolder()
-        File.Delete(ProfilesFile())
         Dim home = OpenPubAssist()
         Try
             AddProfile(home, "Guide", "/src", "/stage", "/prod")
