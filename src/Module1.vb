@@ -18,6 +18,7 @@ Module Module1
                     Application.Run(frmHome)
 
             End Select
+            My.Settings.Save() ' keep the locations set in this run for the next start
         End Sub
     End Class
 

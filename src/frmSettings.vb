@@ -263,6 +263,7 @@ ErrorHandler:
     Private Sub btnRestart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRestart.Click
 
         'Refresh Values
+        My.Settings.Save() ' the restarted program reads the locations set in this run
         System.Windows.Forms.Application.Restart()
         System.Windows.Forms.Application.Exit()
 
@@ -476,7 +477,6 @@ ErrorHandler:
         defaultArchiveLocation = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\DITA Tools Archives\"
 
         txtZipArchiveLocation.Text = defaultArchiveLocation
-        frmHome.txtDitavalName.Text = defaultArchiveLocation
         Settings.ZipArchiveLocation = defaultArchiveLocation
 
     End Sub
@@ -526,7 +526,7 @@ ErrorHandler:
         For Each foundfile As String In My.Computer.FileSystem.GetFiles(My.Settings.ZipArchiveLocation _
         , FileIO.SearchOption.SearchAllSubDirectories, "*.*")
 
-            My.Computer.FileSystem.DeleteFile(foundfile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+            FileIO.FileSystem.DeleteFile(foundfile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
         Next
 
