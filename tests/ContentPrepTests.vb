@@ -68,6 +68,7 @@ Public Class ContentPrepTests
             home.Show()
             home.btnContentConvert.PerformClick()
             home.txtLocationOfConvertFiles.Text = root
+            home.BackgroundWorker1 = New UiThreadWorker()
             Using d As New Dialogs("OK", Completion(prepared), Completion(prepared))
                 home.btnBeginConversion.PerformClick()
                 Assert.True(Dialogs.WaitFor(Function() prepared.Count > 0))
@@ -115,6 +116,7 @@ Public Class ContentPrepTests
             older.Show()
             older.btnContentConverter.PerformClick()
             older.txtLocationOfConvertFiles.Text = root
+            older.BackgroundWorker1 = New UiThreadWorker()
             Using d As New Dialogs("OK", Completion(prepared), Completion(prepared))
                 older.btnBeginConversion.PerformClick()
                 Assert.True(Dialogs.WaitFor(Function() prepared.Count > 0))
@@ -136,6 +138,7 @@ Public Class ContentPrepTests
             home.Show()
             home.btnContentConvert.PerformClick()
             home.txtLocationOfConvertFiles.Text = ""
+            home.BackgroundWorker1 = New UiThreadWorker()
             Using d As New Dialogs("OK", "OK")
                 home.btnBeginConversion.PerformClick()
                 Assert.True(Dialogs.WaitFor(Function() d.Seen.Count > 0 AndAlso Not home.BackgroundWorker1.IsBusy))
@@ -149,13 +152,12 @@ Public Class ContentPrepTests
             older.Show()
             older.btnContentConverter.PerformClick()
             older.txtLocationOfConvertFiles.Text = ""
-            older.btnBeginConversion.PerformClick()
-            ' Form1's worker shows the refusal from its own thread.
-            Assert.Equal(Refusal, WorkerBox.Answer("OK"))
-            Using d As New Dialogs("OK")
-                Assert.True(Dialogs.WaitFor(Function() Not older.BackgroundWorker1.IsBusy))
+            older.BackgroundWorker1 = New UiThreadWorker()
+            Using d As New Dialogs("OK", "OK")
+                older.btnBeginConversion.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() d.Seen.Count > 0 AndAlso Not older.BackgroundWorker1.IsBusy))
                 Application.DoEvents()
-                Assert.Empty(d.Seen)
+                Assert.Equal({Refusal}, d.Seen)
             End Using
         End Using
     End Sub

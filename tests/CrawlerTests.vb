@@ -46,10 +46,11 @@ Public Class CrawlerTests
                 crawler.btnBrowseDevFolder.PerformClick()
             End Using
             crawler.txtDitamap.Text = Path.Combine(dev, "maps", "dev.ditamap")
-            crawler.btnCollectContent.PerformClick()
-            ' DoWork fills the list and grid from its own thread, then shows its closing box there.
-            WorkerBox.Answer("OK")
-            Assert.True(Dialogs.WaitFor(Function() Not crawler.BackgroundWorker1.IsBusy))
+            crawler.BackgroundWorker1 = New UiThreadWorker()
+            Using New Dialogs("OK")
+                crawler.btnCollectContent.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() Not crawler.BackgroundWorker1.IsBusy))
+            End Using
 
             Dim found = Path.Combine(dev, "concepts", "c1.dita").Replace("/", "\")
             Dim rows = crawler.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).
@@ -89,29 +90,3 @@ Public Class CrawlerTests
     End Sub
 
 End Class
-
-''' <summary>
-''' Answers the modal box that a worker thread opens, pumping no messages on the test thread until
-''' it has closed (mono can crash when two threads drive the display at once). Returns its message.
-''' </summary>
-Friend Module WorkerBox
-
-    Public Function Answer(buttonText As String) As String
-        Dim box As Form = Nothing
-        Dim limit = DateTime.Now.AddSeconds(10)
-        Do Until (box IsNot Nothing AndAlso box.Visible) OrElse DateTime.Now > limit
-            Threading.Thread.Sleep(50)
-            Try
-                box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
-            Catch ex As InvalidOperationException
-            End Try
-        Loop
-        Dim message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
-        Dialogs.Buttons(box).First(Function(b) b.Text = buttonText).PerformClick()
-        Do While box.Visible AndAlso DateTime.Now < limit
-            Threading.Thread.Sleep(50)
-        Loop
-        Return CStr(message)
-    End Function
-
-End Module

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Answers the modal boxes that a test opens: each step is the text of the button to press, or a
 ''' Sub that handles the open dialog itself. The message of each answered box is kept in Seen.

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 Public Class DitavalTests
 
     Private Const AppKey As String = "Software\VB and VBA Program Settings\SelvoTix DITA Tools"

@@ -8,6 +8,7 @@ Public Class PubAssistTests
         ' The designer hides every way in; its handler is the job.
         home.btnPublishingAssistant.Visible = True
         home.btnPublishingAssistant.PerformClick()
+        home.BackgroundWorker3 = New UiThreadWorker With {.WorkerReportsProgress = True}
         Return home
     End Function
 

@@ -4,16 +4,19 @@
 Public Module Running
 
     ''' <summary>
-    ''' Saves the startup window, runs Main and, inside its message loop, hands the window it
-    ''' opened to the steps; then closes that window if the steps left it open. A failure in the
-    ''' steps is raised again once Main has returned.
+    ''' Saves the startup window (Nothing: none, as at a first start), runs Main and, inside its
+    ''' message loop, hands the window it opened to the steps; then closes that window if the
+    ''' steps left it open. A failure in the steps is raised again once Main has returned.
     ''' </summary>
     Public Sub RunProgram(startupForm As String, steps As Action(Of Form))
-        SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", startupForm)
+        If startupForm IsNot Nothing Then SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", startupForm)
         Dim failure As Runtime.ExceptionServices.ExceptionDispatchInfo = Nothing
         Using timer As New Timer With {.Interval = 200}
             AddHandler timer.Tick, Sub()
-                                       Dim opened As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) TypeOf f Is Form1 OrElse TypeOf f Is frmHome)
+                                       ' Main runs the default instance of the window it opens.
+                                       Dim forms = RalleVan.My.MyProject.Forms
+                                       Dim main As Form = If(GetSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "") = "Form1", CType(forms.Form1, Form), forms.frmHome)
+                                       Dim opened As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f Is main)
                                        If opened Is Nothing Then Return
                                        timer.Stop()
                                        Try

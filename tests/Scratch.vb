@@ -6,6 +6,11 @@
 Public Module Scratch
 
     Public Function NewFolder() As String
+        ' Windows that an earlier test left open are closed, so that each test starts as the
+        ' program does.
+        For Each leftOver As Form In Application.OpenForms.Cast(Of Form).ToList()
+            leftOver.Dispose()
+        Next
         Dim folder = Path.Combine(Path.GetTempPath(), "rallevan-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(folder, "C:", "temp"))
         Environment.CurrentDirectory = folder

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Microsoft.Win32
-
 Public Class SettingsTests
 
     Private Const AppKey As String = "Software\VB and VBA Program Settings\SelvoTix DITA Tools"
@@ -22,39 +19,27 @@ Public Class SettingsTests
     <Fact>
     Public Sub LoadDefaultsShowAtHomeAndAreKeptForTheNextStart()
         Dim folder = Scratch.NewFolder()
-        SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "FormHome")
         RalleVan.My.MySettings.Default.DitavalsLocation = ""
         RalleVan.My.MySettings.Default.ContentLoadLocation = ""
         RalleVan.My.MySettings.Default.ZipArchiveLocation = folder & "/"
         RalleVan.My.MySettings.Default.Save()
         Dim ditavalBox As String = Nothing, contentBox As String = Nothing
 
-        Using timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick, Sub()
-                                       If Application.OpenForms.Count = 0 Then Return
-                                       timer.Stop()
-                                       Dim home = CType(Application.OpenForms(0), frmHome)
-                                       home.btnDITAVALCreator.PerformClick()
-                                       Using New Dialogs(CType(Sub(box As Form)
-                                                                   Dim settings = CType(box, frmSettings)
-                                                                   settings.btnDefaultDitaval.PerformClick()
-                                                                   settings.btnDefaultConvLoc.PerformClick()
-                                                                   settings.btnDefaultZipLocation.PerformClick()
-                                                                   settings.btnCancel.PerformClick()
-                                                               End Sub, Action(Of Form)))
-                                           ClickOn(home.lblSettings)
-                                       End Using
-                                       ditavalBox = home.txtDitavalName.Text
-                                       contentBox = home.txtLocationOfConvertFiles.Text
-                                       home.Close()
-                                   End Sub
-            timer.Start()
-            RalleVan.Module1.myStartupClass.Main()
-        End Using
-        ' Main's first-start check leaves Mono's registry holding the Startup key under its own
-        ' spelling of the path; deleting it under that spelling lets a later first start see no key.
-        Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\\VB and VBA Program Settings\\SelvoTix DITA Tools\\Startup", False)
-        SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "FormHome")
+        RunProgram("FormHome", Sub(opened)
+                                   Dim home = CType(opened, frmHome)
+                                   home.btnDITAVALCreator.PerformClick()
+                                   Using New Dialogs(CType(Sub(box As Form)
+                                                               Dim settings = CType(box, frmSettings)
+                                                               settings.btnDefaultDitaval.PerformClick()
+                                                               settings.btnDefaultConvLoc.PerformClick()
+                                                               settings.btnDefaultZipLocation.PerformClick()
+                                                               settings.btnCancel.PerformClick()
+                                                           End Sub, Action(Of Form)))
+                                       ClickOn(home.lblSettings)
+                                   End Using
+                                   ditavalBox = home.txtDitavalName.Text
+                                   contentBox = home.txtLocationOfConvertFiles.Text
+                               End Sub)
 
         Assert.Equal("C:\Ditavals\", ditavalBox)
         Assert.Equal("C:\ContentLoad", contentBox)
