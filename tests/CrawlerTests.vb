@@ -31,15 +31,13 @@ Public Class CrawlerTests
         Dim dev = MakeDev(work)
         Dim load = Path.Combine(work, "load")
         Directory.CreateDirectory(load)
+        ' The Content Prep location as its panel keeps it. The main window stays hidden: a modal
+        ' box disables every open window, and mono's browsers in it then fail now and again.
+        RalleVan.My.MySettings.Default.ContentLoadLocation = load
         Dim home = Global.RalleVan.My.MyProject.Forms.frmHome
         Try
-            home.Show()
-            home.btnContentConvert.PerformClick()
             home.txtLocationOfConvertFiles.Text = load
-            Using d As New Dialogs("OK")
-                home.btnSelectConvertFileLocation.PerformClick()
-            End Using
-            home.btnContentCrawler.PerformClick()
+            Raise(home.btnContentCrawler, "OnClick", EventArgs.Empty)
             Dim crawler = Global.RalleVan.My.MyProject.Forms.frmContentCrawler
             crawler.txtDevFolder.Text = dev
             Using d As New Dialogs("OK")
@@ -76,12 +74,11 @@ Public Class CrawlerTests
                 ' The list is written first; opening it with Process.Start fails under mono.
             End Try
             Assert.Equal(crawler.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text), IO.File.ReadAllLines(log & ".txt"))
-            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(crawler.PictureBox1, {EventArgs.Empty})
+            Raise(crawler.PictureBox1, "OnClick", EventArgs.Empty)
             Assert.Equal(1170, crawler.Width)
 
             crawler.Button2.PerformClick()
-            home.btnContentCrawler.PerformClick()
+            Raise(home.btnContentCrawler, "OnClick", EventArgs.Empty)
             Assert.Equal(dev, Global.RalleVan.My.MyProject.Forms.frmContentCrawler.txtDevFolder.Text)
         Finally
             Global.RalleVan.My.MyProject.Forms.frmContentCrawler.Close()

@@ -8,10 +8,6 @@ Public Class HelpTests
     <Fact>
     Public Sub LinksOpenTheHelpWindowBesideTheMainWindow()
         Scratch.NewFolder()
-        ' An earlier start in this process may have made the Help window without showing it; mono
-        ' shuts its browser down once the other windows' browsers are gone, so start from a fresh
-        ' one, as a new process would.
-        Forms.frmHelp.Dispose()
         RunProgram("FormHome",
             Sub(opened)
                 Dim home = CType(opened, frmHome)
