@@ -115,9 +115,9 @@ Public Class Form1
         Else
             Call ChangeFileExtensions()
             Call RemoveReadOnlyStatus()
+            Call MoveAllTopicFiles()
             Call ProcessContentFiles()
             Call ReplaceGenericTopicId()
-            Call MoveAllTopicFiles()
             Call ProcessDitamaps()
             Call RemoveXmlExtensions()
         End If

@@ -5,7 +5,6 @@ Public Module GlobalVariables
     Public CurrentVersionText As String
 
 
-    Private pathToDir As String = Form1.txtLocationOfConvertFiles.Text
     Public FilesFoundCount As Integer = 0 'This is the original VST code. It's not used.
 
     'Variables below are for the list of files - CONVERT PAGE
@@ -16,7 +15,6 @@ Public Module GlobalVariables
     Private refsCount As Integer = 0
     Private tasksCount As Integer = 0
     Private topicsCount As Integer = 0
-    Private myDir As System.IO.DirectoryInfo = New System.IO.DirectoryInfo(pathToDir)
     Private files() As String
     Public DownloadLocation, newVersionStatic As String
 

@@ -427,6 +427,9 @@ Err_Handler:
                     'When you find a line that doesn't match the version seen at Help > About, do the following:
                     lblNewVersion.Text = strLineInfo
                     lblVersionAvailable.Text = "You have version " & Application.ProductVersion & "."
+                    lblWouldYouLikeToUpdate.Visible = True
+                    lblWouldYouLikeToUpdateDesc.Visible = True
+                    btnUpdate.Visible = True
 
                 ElseIf strLineInfo = currentVersion Then
                     lblVersionAvailable.Text = "You currently have the latest version!"

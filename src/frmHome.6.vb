@@ -12,7 +12,9 @@ Partial Public Class frmHome
         strReleaseNotesURL = "http://docs.example/Help/Tools/DITATools/release/ReleaseNotes.html"
         Me.WebBrowser2.Navigate(New Uri(strReleaseNotesURL))
         pnlReleaseNotes.Visible = True
-        ' This keeps the sidebar above the release notes panel while it slides in.
+        ' The release notes panel comes over the content, and the sidebar stays above it while it
+        ' slides in.
+        pnlReleaseNotes.BringToFront()
         pnlSidebarDITAToolsUpdate.BringToFront()
         ' The loop moves one pixel left per pass and ends only at exactly X = 13. Y is recomputed
         ' each pass so the panel sits just below the header, button bar and info panel.

@@ -46,6 +46,7 @@ Public Class frmSettings
         Me.txtLocationOfDITAOT.Text = Settings.DITAOTLocation
         Me.txtDevFolder.Text = Settings.DevFolderLocation
         Me.txtZipArchiveLocation.Text = Settings.ZipArchiveLocation
+        cbCheckUpdatesOnStartup.Checked = (Settings.OnStartup_CheckUpdates = "Yes")
 
         With lvArchives
             .View = View.Details

@@ -82,6 +82,7 @@ Public Class ContentPrepTests
         Assert.False(Directory.Exists(root & "/topics"))
         Assert.Equal({"install"}, Names(root & "/tasks"))
         Assert.Contains("<xref type=""concept"" href=""overview.xml""/>", Text(root, "concepts/intro"))
+        Assert.Contains("<concept id=""general""><title>General</title><conbody/></concept>", Text(root, "concepts/general"))
         Assert.Contains("<topicref type=""concept"" href=""general.xml""/>", Text(root, "maps/guide.ditamap"))
         Assert.Equal(0, IO.File.GetAttributes(root & "/references/params") And FileAttributes.ReadOnly)
     End Sub
@@ -127,12 +128,13 @@ Public Class ContentPrepTests
         Assert.Equal({"Number of files prepared: 9"}, prepared)
         Assert.Equal({"general", "intro", "overview", "overview_dup"}, Names(root & "/concepts"))
         Assert.Contains("<xref type=""concept"" href=""overview.xml""/>", Text(root, "concepts/intro"))
+        Assert.Contains("<concept id=""general""><title>General</title><conbody/></concept>", Text(root, "concepts/general"))
         Assert.Contains("<topicref type=""topic"" href=""general.xml""/>", Text(root, "maps/guide.ditamap"))
     End Sub
 
     <Fact>
     Public Sub AnEmptyLocationIsRefusedWithoutTheCompletionDialog()
-        Scratch.NewFolder()
+        Dim root = MakeContent()
         Const Refusal As String = "You must select the location of the files to convert."
         Using home As New frmHome
             home.Show()
@@ -148,10 +150,13 @@ Public Class ContentPrepTests
             Assert.Equal("Select the location of the files to convert.  -->", home.txtLocationOfConvertFiles.Text)
             Assert.True(home.btnBeginConversion.Enabled)
         End Using
-        Using older As New Form1
+        ' Form1's own box emptied, then the first action: the module of shared values is set up
+        ' again, as when it is first touched.
+        Using older = RalleVan.My.MyProject.Forms.Form1
             older.Show()
             older.btnContentConverter.PerformClick()
             older.txtLocationOfConvertFiles.Text = ""
+            GetType(GlobalVariables).TypeInitializer.Invoke(Nothing, Nothing)
             older.BackgroundWorker1 = New UiThreadWorker()
             Using d As New Dialogs("OK", "OK")
                 older.btnBeginConversion.PerformClick()
@@ -159,6 +164,13 @@ Public Class ContentPrepTests
                 Application.DoEvents()
                 Assert.Equal({Refusal}, d.Seen)
             End Using
+            Dim prepared As New List(Of String)
+            older.txtLocationOfConvertFiles.Text = root
+            Using d As New Dialogs("OK", Completion(prepared))
+                older.btnBeginConversion.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() prepared.Count > 0))
+            End Using
+            Assert.Equal({"Number of files prepared: 9"}, prepared)
         End Using
     End Sub
 

@@ -70,6 +70,19 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub CheckUpdatesOnStartupShowsTheSavedSettingAndUntickingTurnsItOff()
+        RalleVan.My.MySettings.Default.OnStartup_CheckUpdates = "Yes"
+        Dim settings = OpenSettings(Scratch.NewFolder())
+        Try
+            Assert.True(settings.cbCheckUpdatesOnStartup.Checked)
+            settings.cbCheckUpdatesOnStartup.Checked = False
+            Assert.Equal("No", RalleVan.My.MySettings.Default.OnStartup_CheckUpdates)
+        Finally
+            settings.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub VersionOneIsTheStartupFormForTheNextStart()
         Dim settings = OpenSettings(Scratch.NewFolder())
         Try

@@ -20,7 +20,9 @@ Module DocsServer
             Dim stream As NetworkStream = client.GetStream()
             Dim reader As New StreamReader(stream, Encoding.ASCII)
             ' A proxied request names the whole address: GET http://docs.example/Help/x.txt HTTP/1.1
-            Dim address As String = reader.ReadLine().Split(" "c)(1)
+            Dim requestLine As String = reader.ReadLine()
+            If requestLine Is Nothing Then Return ' closed before it asked for anything
+            Dim address As String = requestLine.Split(" "c)(1)
             Do While reader.ReadLine() <> ""
             Loop
             Dim requested As String = New Uri(New Uri("http://localhost"), address).AbsolutePath
