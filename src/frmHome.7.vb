@@ -388,6 +388,7 @@ Partial Public Class frmHome
     End Sub
 
     Private Sub CheckForUpdates()
+        On Error GoTo ErrorHandler
         progbarCheckUpdate.Increment(5)
         lblProgressPercent.Text = CStr(progbarCheckUpdate.Value)
 
@@ -406,7 +407,7 @@ Partial Public Class frmHome
                 'Get current version from the assembly and see if it matches the content of strWebResp
                 Dim currentVersion As String = Application.ProductVersion
                 'Check for changes
-                If strWebResp.Contains(currentVersion) Then
+                If strWebResp.Trim() = currentVersion Then
                     lblCheckingForUpdate.Text = "You are up to date!"
                     With pbUpToDate
                         .Visible = True
@@ -437,6 +438,14 @@ Partial Public Class frmHome
             End If
         End If
 
+        Exit Sub
+
+ErrorHandler:
+        MsgBox(Err.Number & vbNewLine & Err.Description)
+        With btnCheckForUpdate
+            .Enabled = True
+            .Text = "Check for Updates"
+        End With
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
@@ -458,7 +467,7 @@ Partial Public Class frmHome
                 'Get current version from the assembly and see if it matches the content of strWebResp
                 Dim currentVersion As String = Application.ProductVersion
                 'Check for changes
-                If strWebResp.Contains(currentVersion) Then
+                If strWebResp.Trim() = currentVersion Then
                     lblCheckingForUpdate.Text = "You are up to date!"
                     With pbUpToDate
                         .Visible = True
@@ -499,6 +508,10 @@ ErrorHandler:
         End Select
 
         MsgBox(Err.Number & vbNewLine & Err.Description)
+        With btnCheckForUpdate
+            .Enabled = True
+            .Text = "Check for Updates"
+        End With
     End Sub
 
 

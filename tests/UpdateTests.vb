@@ -114,6 +114,21 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub HomeCheckForUpdatesSaysSoWhenASecondCheckFails()
+        Serve(ToolVersionFile, ProgramVersion)
+        Using home As New frmHome(), boxes As New Dialogs("OK")
+            home.Show()
+            home.btnCheckForUpdate.PerformClick()
+            Assert.True(Dialogs.WaitFor(Function() home.progbarCheckUpdate.Value = 100 AndAlso home.btnCheckForUpdate.Enabled))
+
+            File.Delete(Path.Combine(Environment.GetEnvironmentVariable("DOCS_FOLDER"), ToolVersionFile))
+            home.btnCheckForUpdate.PerformClick()
+            Assert.Contains("(404) Not Found", boxes.Seen.Single())
+            Assert.True(home.btnCheckForUpdate.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SettingsCheckForNewVersionOpensTheUpdateWindow()
         Serve(ToolVersionFile, ProgramVersion)
         Dim forms = RalleVan.My.MyProject.Forms
