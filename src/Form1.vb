@@ -1170,7 +1170,7 @@ errHandler:
         'CHECK FOR NEW VERSION OF THE DITA-OT INSTALLER
         On Error GoTo errHandler
 
-        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, String.Empty, String.Empty, True, 100, True)
+        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, String.Empty, String.Empty, True, 5000, True)
         Using reader As StreamReader = New StreamReader(currentVersion)
             GlobalVariables.CurrentVersionText = reader.ReadLine()
         End Using
@@ -1211,6 +1211,7 @@ errHandler:
         My.Computer.FileSystem.DeleteFile(versionInfoDownloadLocation)
 
 errHandler:
+        If Err.Number <> 0 Then MsgBox(Err.Number & ": " & Err.Description)
         Exit Sub
     End Sub
 

@@ -18,10 +18,10 @@ Partial Public Class frmHome
                                                    ByRef versionInfoLink As String, _
                                                    ByRef versionInfoDownloadLocation As String)
 
-        ' Any failure in the download, the two reads or the delete jumps to DidntWork and ends the
-        ' method silently. The steps after the failing one are skipped, including restoring the
-        ' cursor and deleting the downloaded file. The download uses no credentials, shows
-        ' progress UI, allows a 100 ms connection timeout and overwrites an existing file.
+        ' Any failure in the download, the two reads or the delete jumps to DidntWork, which
+        ' restores the cursor, deletes the downloaded file and ends the method without a message.
+        ' The download uses no credentials, shows progress UI, allows a 5 second connection
+        ' timeout and overwrites an existing file.
         On Error GoTo DidntWork
         '
         'Set cursor to waiting
@@ -29,7 +29,7 @@ Partial Public Class frmHome
         '
         'Download version info file
         '
-        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, "", "", True, 100, True)
+        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, "", "", True, 5000, True)
         '
         'The following reads from the current version file - should only contain one line
         Using sr As StreamReader = New StreamReader(currentVersion)
@@ -96,7 +96,8 @@ Partial Public Class frmHome
         Exit Sub
 ' Errors end here without any message.
 DidntWork:
-        '
+        Me.Cursor = Cursors.Default
+        If File.Exists(versionInfoDownloadLocation) Then File.Delete(versionInfoDownloadLocation)
     End Sub
 
     '**************************************************************************

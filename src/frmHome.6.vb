@@ -82,6 +82,7 @@ Err:
             Case Else
                 MsgBox(Err.Number & ": " & Err.Description)
         End Select
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub btnUpdate_MouseEnter(sender As Object, e As EventArgs) Handles btnUpdate.MouseEnter

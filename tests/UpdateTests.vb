@@ -58,6 +58,37 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub DitaOtPanelWaitsForASlowServer()
+        InstallDitaOt("2.4")
+        ' A proxy that answers the version file after 300 ms, as an ordinary network may.
+        Dim slow As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        slow.Start()
+        Threading.Tasks.Task.Run(
+            Sub()
+                Using client = slow.AcceptTcpClient(), reader As New StreamReader(client.GetStream())
+                    Do While reader.ReadLine() <> ""
+                    Loop
+                    Threading.Thread.Sleep(300)
+                    Dim reply = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 4" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "2.5" & vbLf)
+                    client.GetStream().Write(reply, 0, reply.Length)
+                End Using
+            End Sub)
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(slow.LocalEndpoint, Net.IPEndPoint).Port)
+        Try
+            Using home As New frmHome()
+                home.Show()
+                home.btnDITAOTInstaller.PerformClick()
+                home.btnGoDITAOT.PerformClick()
+                Assert.StartsWith("New version available!  2.5", home.txtNewDITAOTVersion.Text)
+            End Using
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+            slow.Stop()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DitaOtPanelOffersTheDownloadWhenNoneIsInstalled()
         Using home As New frmHome()
             home.Show()
