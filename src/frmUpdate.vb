@@ -113,7 +113,7 @@ bye:
         dlg.ShowDialog()
 
         If dlg.SelectedPath <> "" Then
-            filename = "\RalleVan_" & newVersionStatic & ".exe"
+            filename = "\RalleVan_" & newVersionStatic.Replace("\", "_").Replace("/", "_") & ".exe"
             My.Computer.Network.DownloadFile(UpdateLocation, dlg.SelectedPath & filename)
 
             btnUpdate.Visible = False

@@ -179,6 +179,21 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub UpdateWindowSavesTheSetupInTheChosenFolder()
+        Serve(ToolVersionFile, "2.0/RC1")
+        Serve("Help/SelvoTix_Tools/RalleVan/release/setup.exe", "new setup")
+        Using update As New frmUpdate()
+            update.Show()
+            Using New Dialogs(New Action(Of Form)(AddressOf ChooseFirstFolder), "OK")
+                update.btnUpdate.PerformClick()
+            End Using
+            Dim setup = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "RalleVan_2.0_RC1.exe")
+            Assert.Equal("new setup" & vbLf, File.ReadAllText(setup))
+            Assert.Equal("Download complete!", update.lblDownloading.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OlderWindowChecksTheDitaOtVersion()
         InstallDitaOt("2.4")
         Serve(DitaOtVersionFile, "2.5")
