@@ -24,7 +24,7 @@ Public Class frmCheckForUpdate
         On Error GoTo L0
         Dim vTemp As String
         ' Download file from link to location before reading
-        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation)
+        My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, Nothing, Nothing, False, 100000, True)
 
         Using mySR As System.IO.StreamReader = New System.IO.StreamReader(versionInfoDownloadLocation)
             Do
@@ -64,6 +64,9 @@ L0:
                 MsgBox(Err.Number & ": " & Err.Description & vbCrLf & vbCrLf & _
                 "If this error persists, please contact Alex Sample and provide the error number and description.")
         End Select
+        If Err.Number <> 0 Then lblMessage.Text = "Checking for new version failed."
+        picProgress.Visible = False
+        btnClose.Visible = True
 
 
     End Sub
