@@ -58,6 +58,37 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub DitaOtPanelWaitsForASlowServer()
+        InstallDitaOt("2.4")
+        ' A proxy that answers the version file after 300 ms, as an ordinary network may.
+        Dim slow As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        slow.Start()
+        Threading.Tasks.Task.Run(
+            Sub()
+                Using client = slow.AcceptTcpClient(), reader As New StreamReader(client.GetStream())
+                    Do While reader.ReadLine() <> ""
+                    Loop
+                    Threading.Thread.Sleep(300)
+                    Dim reply = Text.Encoding.ASCII.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 4" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "2.5" & vbLf)
+                    client.GetStream().Write(reply, 0, reply.Length)
+                End Using
+            End Sub)
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & CType(slow.LocalEndpoint, Net.IPEndPoint).Port)
+        Try
+            Using home As New frmHome()
+                home.Show()
+                home.btnDITAOTInstaller.PerformClick()
+                home.btnGoDITAOT.PerformClick()
+                Assert.StartsWith("New version available!  2.5", home.txtNewDITAOTVersion.Text)
+            End Using
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+            slow.Stop()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DitaOtPanelOffersTheDownloadWhenNoneIsInstalled()
         Using home As New frmHome()
             home.Show()
@@ -114,6 +145,21 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
+    Public Sub HomeCheckForUpdatesSaysSoWhenASecondCheckFails()
+        Serve(ToolVersionFile, ProgramVersion)
+        Using home As New frmHome(), boxes As New Dialogs("OK")
+            home.Show()
+            home.btnCheckForUpdate.PerformClick()
+            Assert.True(Dialogs.WaitFor(Function() home.progbarCheckUpdate.Value = 100 AndAlso home.btnCheckForUpdate.Enabled))
+
+            File.Delete(Path.Combine(Environment.GetEnvironmentVariable("DOCS_FOLDER"), ToolVersionFile))
+            home.btnCheckForUpdate.PerformClick()
+            Assert.Contains("(404) Not Found", boxes.Seen.Single())
+            Assert.True(home.btnCheckForUpdate.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SettingsCheckForNewVersionOpensTheUpdateWindow()
         Serve(ToolVersionFile, ProgramVersion)
         Dim forms = RalleVan.My.MyProject.Forms
@@ -130,6 +176,21 @@ Public Class UpdateTests
             forms.frmUpdate.Close()
             forms.frmSettings.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub UpdateWindowSavesTheSetupInTheChosenFolder()
+        Serve(ToolVersionFile, "2.0/RC1")
+        Serve("Help/SelvoTix_Tools/RalleVan/release/setup.exe", "new setup")
+        Using update As New frmUpdate()
+            update.Show()
+            Using New Dialogs(New Action(Of Form)(AddressOf ChooseFirstFolder), "OK")
+                update.btnUpdate.PerformClick()
+            End Using
+            Dim setup = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "RalleVan_2.0_RC1.exe")
+            Assert.Equal("new setup" & vbLf, File.ReadAllText(setup))
+            Assert.Equal("Download complete!", update.lblDownloading.Text)
+        End Using
     End Sub
 
     <Fact>
