@@ -50,7 +50,7 @@ Partial Public Class frmHome
         If DLokButtonPath.SelectedPath <> "" Then
             ' The leading backslash joins the name to the chosen folder. For example, C:\Tools
             ' with version 2.1 gives C:\Tools\RalleVan_2.1.exe.
-            FileName = "\RalleVan_" & newVersionStatic & ".exe"
+            FileName = "\RalleVan_" & newVersionStatic.Replace("\", "_").Replace("/", "_") & ".exe"
             My.Computer.Network.DownloadFile(UpdateLocation, DLokButtonPath.SelectedPath & FileName)
             btnUpdate.Visible = False
             btnOpenDlownloadLocation.Visible = True
