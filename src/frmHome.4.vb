@@ -393,29 +393,29 @@ DidntWork:
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\concepts", "*.dita")
             ' For example, concepts\intro.dita becomes concepts\intro.xml.
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             ' File.Move throws if the target already exists. Any failure shows the error and skips
             ' all the remaining files and folders.
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\conrefs", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\references", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\tasks", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\topics", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
 
@@ -672,8 +672,8 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
-            fileContent = fileContent.Replace("<topic", "<concept")
-            fileContent = fileContent.Replace("/topic", "/concept")
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
+            fileContent = fileContent.Replace("/topic>", "/concept>")
             ' This runs after the DTD identifier has been reduced to topic.dtd, so that value also
             ' ends up as concept.dtd.
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
@@ -708,9 +708,9 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
-            ' Unlike the concepts pass, the opening <topic tag is not replaced here, and only
-            ' closing tags written as /topic> are matched. The doctype and body are still changed
-            ' to their concept forms.
+            ' As in the concepts pass, a topic element becomes a concept, opening and closing tags
+            ' alike, to match the concept doctype and body.
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
             fileContent = fileContent.Replace("/topic>", "/concept>")
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
             fileContent = fileContent.Replace(".dita""", ".xml""")
@@ -742,6 +742,7 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
             fileContent = fileContent.Replace("/topic>", "/concept>")
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
             fileContent = fileContent.Replace(".dita""", ".xml""")
@@ -773,6 +774,7 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
             fileContent = fileContent.Replace("/topic>", "/concept>")
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
             fileContent = fileContent.Replace(".dita""", ".xml""")

@@ -172,7 +172,8 @@ Err_Handler:
             sfoutput = sfoutput.Replace("href=""../concepts/", "type=""concept"" href=""")
             sfoutput = sfoutput.Replace("href=""../tasks/", "type=""task"" href=""")
             sfoutput = sfoutput.Replace("href=""../references/", "type=""reference"" href=""")
-            sfoutput = sfoutput.Replace(".dita", ".xml")
+            sfoutput = sfoutput.Replace(".dita""", ".xml""")
+            sfoutput = sfoutput.Replace(".dita#", ".xml#")
 
 
             'Write all of the changed data back to the file. 
@@ -208,7 +209,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strConceptsDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 
@@ -217,7 +218,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strConrefsDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 
@@ -226,7 +227,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strReferencesDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 
@@ -235,7 +236,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strTasksDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 

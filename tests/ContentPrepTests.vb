@@ -177,9 +177,15 @@ Public Class ContentPrepTests
     <Fact>
     Public Sub ExtensionsReadOnlyAndGenericIds()
         Dim root = MakeContent()
+        ' A location whose folder name holds the extension.
+        Directory.Move(root, root & ".dita")
+        root &= ".dita"
         Using home As New frmHome
             home.txtLocationOfConvertFiles.Text = root
-            home.ChangeFileExtensions()
+            Using d As New Dialogs("OK")
+                home.ChangeFileExtensions()
+                Assert.Empty(d.Seen)
+            End Using
             Assert.Equal({"general.xml", "overview.xml"}, Names(root & "/topics"))
             Assert.Equal({"shared.xml"}, Names(root & "/conrefs"))
             Assert.Equal({"guide.ditamap"}, Names(root & "/maps"))
@@ -198,6 +204,11 @@ Public Class ContentPrepTests
     <Fact>
     Public Sub ContentAndDitamapRewritesDropTheFolderPaths()
         Dim root = MakeContent()
+        ' A reference whose root is a topic, a link into another folder's topics, a map of maps
+        ' with a filter.
+        IO.File.WriteAllText(root & "/references/note.dita", Header & "<topic id=""note""><title>Note</title><body/></topic>")
+        IO.File.WriteAllText(root & "/concepts/links.dita", "<topic id=""links""><body><xref href=""../../library/topics/glossary.dita""/></body></topic>")
+        IO.File.WriteAllText(root & "/maps/set.ditamap", "<map><topicref href=""guide.ditamap"" format=""ditamap""/><ditavalref href=""filter.ditaval""/></map>")
         Using home As New frmHome
             home.txtLocationOfConvertFiles.Text = root
             home.ChangeFileExtensions()
@@ -217,6 +228,9 @@ Public Class ContentPrepTests
         Assert.Contains("<map><topicref type=""concept"" href=""intro.xml""/><topicref type=""concept"" href=""general.xml""/>" &
                         "<topicref type=""task"" href=""install.xml""/><topicref type=""reference"" href=""params.xml""/></map>",
                         Text(root, "maps/guide.ditamap"))
+        Assert.Contains("<concept id=""note""><title>Note</title><conbody/></concept>", Text(root, "references/note.xml"))
+        Assert.Contains("<xref href=""../../library/topics/glossary.xml""/>", Text(root, "concepts/links.xml"))
+        Assert.Contains("<topicref href=""guide.ditamap"" format=""ditamap""/><ditavalref href=""filter.ditaval""/>", Text(root, "maps/set.ditamap"))
     End Sub
 
     <Fact>
