@@ -203,6 +203,8 @@ DidntWork:
     ''' </summary>
     Public Sub CheckFoldersAndFiles()
         On Error GoTo DidntWork
+        ' Cleared so that a failure of an earlier check does not refuse this one.
+        ErrorsInCheckingFolders = False
         '
         'Code used from Merge DITA Files tool (with modifications)
         '
@@ -337,15 +339,17 @@ DidntWork:
             btnBeginConversion.Enabled = True
             CancelStatus = True
         End If
+        Exit Sub
         '
 DidntWork:
         Select Case Err.Number
             Case 0
                 Resume Next
-            ' Visual Basic error 76 is "Path not found". The caller reports it with the
-            ' folder-not-found message.
-            Case 76
-                ErrorsInCheckingFolders = True
+            ' A failure to list or create a subfolder, such as 76 "Path not found" or access
+            ' denied, is reported by the caller with the folder-not-found message. A location that
+            ' is no path at all, such as an empty box, is left to the worker, which refuses it.
+            Case Else
+                ErrorsInCheckingFolders = Not TypeOf Err.GetException() Is ArgumentException
         End Select
         '
     End Sub
@@ -423,9 +427,9 @@ DidntWork:
         '
 DidntWork:
         If Err.Number = 0 Then
-            MsgBox(Err.Description)
+            Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Description)
         Else
-            MsgBox(Err.Number & ": " & Err.Description)
+            Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Number & ": " & Err.Description)
         End If
     End Sub
 

@@ -139,13 +139,16 @@ Partial Public Class frmHome
         Next
 
         My.Computer.FileSystem.DeleteDirectory(strTopicsDir, FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
+        Exit Sub
 
 Err_Handler:
         Select Case Err.Number
             Case 57
-                MsgBox("Duplicate files were identified when moving topic files to the concepts folder." & vbCrLf & vbCrLf & "You will need to verify that you want the files in:      " & txtLocationOfConvertFiles.Text & "\topics" & vbCrLf & "to be moved to: " & vbCrLf & "     " & txtLocationOfConvertFiles.Text & "\concepts" & vbCrLf & "and then move them manually.", MsgBoxStyle.Exclamation, "SelvoTix DITA Tools - Duplicate files found")
+                Invoke(New Action(Of String)(Sub(message) MsgBox(message, MsgBoxStyle.Exclamation, "SelvoTix DITA Tools - Duplicate files found")), "Duplicate files were identified when moving topic files to the concepts folder." & vbCrLf & vbCrLf & "You will need to verify that you want the files in:      " & txtLocationOfConvertFiles.Text & "\topics" & vbCrLf & "to be moved to: " & vbCrLf & "     " & txtLocationOfConvertFiles.Text & "\concepts" & vbCrLf & "and then move them manually.")
             Case 0
                 Resume Next
+            Case Else
+                Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Number & ": " & Err.Description)
         End Select
     End Sub
 
@@ -188,7 +191,7 @@ Err_Handler:
             Case 0, 20, 76 : Resume Next
         End Select
 
-        MsgBox(Err.Number & ": " & Err.Description)
+        Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Number & ": " & Err.Description)
 
     End Sub
 
@@ -253,6 +256,10 @@ Err_Handler:
 #Region "BACKGROUNDWORKER"
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        ' Put back whatever the outcome, so that the user can start again.
+        btnBeginConversion.Enabled = True
+        picWaitLoader.Visible = False
+        lblPleaseWait.Visible = False
         If (e.Error IsNot Nothing) Then
             MessageBox.Show(e.Error.Message)
         ElseIf e.Cancelled Then
@@ -260,9 +267,6 @@ Err_Handler:
         Else
             ' Finally, handle the case where the operation succeeded.
             'do something with results of successfully completed long-running operation
-            btnBeginConversion.Enabled = True
-            picWaitLoader.Visible = False
-            lblPleaseWait.Visible = False
 
             ' DoWork sets this flag when no location was given; it is read once the worker is done.
             If BadLocationOfConvertFiles = True Then

@@ -110,6 +110,31 @@ Public Class ContentPrepTests
     End Sub
 
     <Fact>
+    Public Sub ASubfolderThatCannotBeMadeIsRefusedUntilItCan()
+        Dim root = MakeContent("images")
+        IO.File.WriteAllText(root & "/images", "")
+        Dim prepared As New List(Of String)
+        Using home As New frmHome
+            home.Show()
+            home.btnContentConvert.PerformClick()
+            home.txtLocationOfConvertFiles.Text = root
+            home.BackgroundWorker1 = New UiThreadWorker()
+            Using d As New Dialogs("OK")
+                home.btnBeginConversion.PerformClick()
+                Assert.StartsWith("The expected files or folders were not found in: " & root, d.Seen.Single())
+            End Using
+            Assert.True(home.btnBeginConversion.Enabled)
+            Assert.Equal({"intro.dita", "overview.dita"}, Names(root & "/concepts"))
+            IO.File.Delete(root & "/images")
+            Using d As New Dialogs("OK", Completion(prepared))
+                home.btnBeginConversion.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() prepared.Count > 0))
+            End Using
+        End Using
+        Assert.Equal({"Number of files prepared: 8"}, prepared)
+    End Sub
+
+    <Fact>
     Public Sub Form1ConvertsWithItsOwnCopyOfThePipeline()
         Dim root = MakeContent()
         Dim prepared As New List(Of String)
