@@ -115,10 +115,10 @@ Public Class ContentPrepTests
         IO.File.WriteAllText(root & "/images", "")
         Dim prepared As New List(Of String)
         Using home As New frmHome
+            home.BackgroundWorker1 = New UiThreadWorker()
             home.Show()
             home.btnContentConvert.PerformClick()
             home.txtLocationOfConvertFiles.Text = root
-            home.BackgroundWorker1 = New UiThreadWorker()
             Using d As New Dialogs("OK")
                 home.btnBeginConversion.PerformClick()
                 Assert.StartsWith("The expected files or folders were not found in: " & root, d.Seen.Single())
