@@ -204,6 +204,8 @@ DidntWork:
     ''' </summary>
     Public Sub CheckFoldersAndFiles()
         On Error GoTo DidntWork
+        ' Cleared so that a failure of an earlier check does not refuse this one.
+        ErrorsInCheckingFolders = False
         '
         'Code used from Merge DITA Files tool (with modifications)
         '
@@ -338,15 +340,17 @@ DidntWork:
             btnBeginConversion.Enabled = True
             CancelStatus = True
         End If
+        Exit Sub
         '
 DidntWork:
         Select Case Err.Number
             Case 0
                 Resume Next
-            ' Visual Basic error 76 is "Path not found". The caller reports it with the
-            ' folder-not-found message.
-            Case 76
-                ErrorsInCheckingFolders = True
+            ' A failure to list or create a subfolder, such as 76 "Path not found" or access
+            ' denied, is reported by the caller with the folder-not-found message. A location that
+            ' is no path at all, such as an empty box, is left to the worker, which refuses it.
+            Case Else
+                ErrorsInCheckingFolders = Not TypeOf Err.GetException() Is ArgumentException
         End Select
         '
     End Sub
@@ -394,29 +398,29 @@ DidntWork:
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\concepts", "*.dita")
             ' For example, concepts\intro.dita becomes concepts\intro.xml.
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             ' File.Move throws if the target already exists. Any failure shows the error and skips
             ' all the remaining files and folders.
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\conrefs", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\references", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\tasks", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
         '
         For Each fileName As String In IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\topics", "*.dita")
-            filePath = fileName.Replace(".dita", ".xml")
+            filePath = IO.Path.ChangeExtension(fileName, ".xml")
             IO.File.Move(fileName, filePath)
         Next fileName
 
@@ -424,9 +428,9 @@ DidntWork:
         '
 DidntWork:
         If Err.Number = 0 Then
-            MsgBox(Err.Description)
+            Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Description)
         Else
-            MsgBox(Err.Number & ": " & Err.Description)
+            Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Number & ": " & Err.Description)
         End If
     End Sub
 
@@ -673,8 +677,8 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
-            fileContent = fileContent.Replace("<topic", "<concept")
-            fileContent = fileContent.Replace("/topic", "/concept")
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
+            fileContent = fileContent.Replace("/topic>", "/concept>")
             ' This runs after the DTD identifier has been reduced to topic.dtd, so that value also
             ' ends up as concept.dtd.
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
@@ -709,9 +713,9 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
-            ' Unlike the concepts pass, the opening <topic tag is not replaced here, and only
-            ' closing tags written as /topic> are matched. The doctype and body are still changed
-            ' to their concept forms.
+            ' As in the concepts pass, a topic element becomes a concept, opening and closing tags
+            ' alike, to match the concept doctype and body.
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
             fileContent = fileContent.Replace("/topic>", "/concept>")
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
             fileContent = fileContent.Replace(".dita""", ".xml""")
@@ -743,6 +747,7 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
             fileContent = fileContent.Replace("/topic>", "/concept>")
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
             fileContent = fileContent.Replace(".dita""", ".xml""")
@@ -774,6 +779,7 @@ DidntWork:
             fileContent = fileContent.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             fileContent = fileContent.Replace("<body", "<conbody")
             fileContent = fileContent.Replace("/body>", "/conbody>")
+            fileContent = Regex.Replace(fileContent, "<topic(?=[\s>])", "<concept")
             fileContent = fileContent.Replace("/topic>", "/concept>")
             fileContent = fileContent.Replace("topic.dtd", "concept.dtd")
             fileContent = fileContent.Replace(".dita""", ".xml""")

@@ -139,13 +139,16 @@ Partial Public Class frmHome
         Next
 
         My.Computer.FileSystem.DeleteDirectory(strTopicsDir, FileIO.DeleteDirectoryOption.ThrowIfDirectoryNonEmpty)
+        Exit Sub
 
 Err_Handler:
         Select Case Err.Number
             Case 57
-                MsgBox("Duplicate files were identified when moving topic files to the concepts folder." & vbCrLf & vbCrLf & "You will need to verify that you want the files in:      " & txtLocationOfConvertFiles.Text & "\topics" & vbCrLf & "to be moved to: " & vbCrLf & "     " & txtLocationOfConvertFiles.Text & "\concepts" & vbCrLf & "and then move them manually.", MsgBoxStyle.Exclamation, "SelvoTix DITA Tools - Duplicate files found")
+                Invoke(New Action(Of String)(Sub(message) MsgBox(message, MsgBoxStyle.Exclamation, "SelvoTix DITA Tools - Duplicate files found")), "Duplicate files were identified when moving topic files to the concepts folder." & vbCrLf & vbCrLf & "You will need to verify that you want the files in:      " & txtLocationOfConvertFiles.Text & "\topics" & vbCrLf & "to be moved to: " & vbCrLf & "     " & txtLocationOfConvertFiles.Text & "\concepts" & vbCrLf & "and then move them manually.")
             Case 0
                 Resume Next
+            Case Else
+                Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Number & ": " & Err.Description)
         End Select
     End Sub
 
@@ -172,7 +175,8 @@ Err_Handler:
             sfoutput = sfoutput.Replace("href=""../concepts/", "type=""concept"" href=""")
             sfoutput = sfoutput.Replace("href=""../tasks/", "type=""task"" href=""")
             sfoutput = sfoutput.Replace("href=""../references/", "type=""reference"" href=""")
-            sfoutput = sfoutput.Replace(".dita", ".xml")
+            sfoutput = sfoutput.Replace(".dita""", ".xml""")
+            sfoutput = sfoutput.Replace(".dita#", ".xml#")
 
 
             'Write all of the changed data back to the file. 
@@ -187,7 +191,7 @@ Err_Handler:
             Case 0, 20, 76 : Resume Next
         End Select
 
-        MsgBox(Err.Number & ": " & Err.Description)
+        Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Number & ": " & Err.Description)
 
     End Sub
 
@@ -208,7 +212,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strConceptsDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 
@@ -217,7 +221,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strConrefsDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 
@@ -226,7 +230,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strReferencesDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 
@@ -235,7 +239,7 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strTasksDir, "\", filename)
-            Dim newset As String = strPath.Replace(".xml", "")
+            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
             File.Move(inFile, newset)
         Next inFile
 
@@ -252,6 +256,10 @@ Err_Handler:
 #Region "BACKGROUNDWORKER"
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        ' Put back whatever the outcome, so that the user can start again.
+        btnBeginConversion.Enabled = True
+        picWaitLoader.Visible = False
+        lblPleaseWait.Visible = False
         If (e.Error IsNot Nothing) Then
             MessageBox.Show(e.Error.Message)
         ElseIf e.Cancelled Then
@@ -259,9 +267,6 @@ Err_Handler:
         Else
             ' Finally, handle the case where the operation succeeded.
             'do something with results of successfully completed long-running operation
-            btnBeginConversion.Enabled = True
-            picWaitLoader.Visible = False
-            lblPleaseWait.Visible = False
 
             ' DoWork sets this flag when no location was given; it is read once the worker is done.
             If BadLocationOfConvertFiles = True Then
