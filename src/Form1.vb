@@ -479,8 +479,15 @@ errHandler:
             If DialogResult = Windows.Forms.DialogResult.OK Then
                 Resume Next
             Else
+                btnBeginConversion.Enabled = True
+                CancelStatus = True
                 Exit Sub
             End If
+        ElseIf strLocationOfFiles <> "" Then
+            ' An empty location is left to the worker, which refuses it.
+            MsgBox(Err.Number & ": " & Err.Description)
+            btnBeginConversion.Enabled = True
+            CancelStatus = True
         End If
     End Sub
 
@@ -777,12 +784,13 @@ errHandler:
             contents = contents.Replace(strditaTask, strxmlTask)
             contents = contents.Replace(strditaReference, strxmlReference)
             contents = contents.Replace(strConrefs, strConrefsRemoveLocation)
-            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
+            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE reference")
             contents = contents.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
-            contents = contents.Replace("<body", "<conbody")
-            contents = contents.Replace("/body>", "/conbody>")
-            contents = contents.Replace("/topic>", "/concept>")
-            contents = contents.Replace("topic.dtd", "concept.dtd")
+            contents = contents.Replace("<body", "<refbody")
+            contents = contents.Replace("/body>", "/refbody>")
+            contents = contents.Replace("<topic", "<reference")
+            contents = contents.Replace("/topic>", "/reference>")
+            contents = contents.Replace("topic.dtd", "reference.dtd")
             contents = contents.Replace(".dita""", ".xml""")
             contents = contents.Replace(".dita#", ".xml#")
 
@@ -806,12 +814,13 @@ errHandler:
             contents = contents.Replace(strditaTask, strxmlTask)
             contents = contents.Replace(strditaReference, strxmlReference)
             contents = contents.Replace(strConrefs, strConrefsRemoveLocation)
-            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
+            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE task")
             contents = contents.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
-            contents = contents.Replace("<body", "<conbody")
-            contents = contents.Replace("/body>", "/conbody>")
-            contents = contents.Replace("/topic>", "/concept>")
-            contents = contents.Replace("topic.dtd", "concept.dtd")
+            contents = contents.Replace("<body", "<taskbody")
+            contents = contents.Replace("/body>", "/taskbody>")
+            contents = contents.Replace("<topic", "<task")
+            contents = contents.Replace("/topic>", "/task>")
+            contents = contents.Replace("topic.dtd", "task.dtd")
             contents = contents.Replace(".dita""", ".xml""")
             contents = contents.Replace(".dita#", ".xml#")
 
@@ -839,6 +848,7 @@ errHandler:
             contents = contents.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             contents = contents.Replace("<body", "<conbody")
             contents = contents.Replace("/body>", "/conbody>")
+            contents = contents.Replace("<topic", "<concept")
             contents = contents.Replace("/topic>", "/concept>")
             contents = contents.Replace("topic.dtd", "concept.dtd")
             contents = contents.Replace(".dita""", ".xml""")
@@ -1032,7 +1042,8 @@ errHandler:
             text = text.Replace(strditaConcept, strxmlConcept)
             text = text.Replace(strditaTask, strxmlTask)
             text = text.Replace(strditaReference, strxmlReference)
-            text = text.Replace(".dita", ".xml")
+            text = text.Replace(".dita""", ".xml""")
+            text = text.Replace(".dita#", ".xml#")
 
             ' Write modifications of 'text' to the same spot.
             ' (Default encoding is UTF-8)

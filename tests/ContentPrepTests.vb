@@ -133,6 +133,46 @@ Public Class ContentPrepTests
     End Sub
 
     <Fact>
+    Public Sub Form1RewritesEachFolderAsItsOwnTypeAndKeepsMapLinks()
+        Dim root = MakeContent()
+        IO.File.WriteAllText(Path.Combine(root, "references/limits.dita"), Header & "<topic id=""referenceId""><title>Limits</title><body><p>8</p></body></topic>")
+        IO.File.WriteAllText(Path.Combine(root, "tasks/setup.dita"), Header & "<topic id=""taskId""><title>Setup</title><body><p>Run</p></body></topic>")
+        IO.File.WriteAllText(Path.Combine(root, "maps/all.ditamap"), "<map><topicref href=""guide.ditamap"" format=""ditamap""/></map>")
+        Using older As New Form1
+            older.txtLocationOfConvertFiles.Text = root
+            older.ChangeFileExtensions()
+            older.ProcessContentFiles()
+            older.ProcessDitamaps()
+        End Using
+        Assert.Contains("<concept id=""conceptId""><title>General</title><conbody/></concept>", Text(root, "topics/general.xml"))
+        Dim limits = Text(root, "references/limits.xml")
+        Assert.Contains("<!DOCTYPE reference PUBLIC ""-//OASIS//DTD DITA Topic//EN"" reference.dtd>", limits)
+        Assert.Contains("<reference id=""referenceId""><title>Limits</title><refbody><p>8</p></refbody></reference>", limits)
+        Dim setup = Text(root, "tasks/setup.xml")
+        Assert.Contains("<!DOCTYPE task PUBLIC ""-//OASIS//DTD DITA Topic//EN"" task.dtd>", setup)
+        Assert.Contains("<task id=""taskId""><title>Setup</title><taskbody><p>Run</p></taskbody></task>", setup)
+        Assert.Contains("<topicref href=""guide.ditamap"" format=""ditamap""/>", Text(root, "maps/all.ditamap"))
+    End Sub
+
+    <Fact>
+    Public Sub Form1StopsWhenTheFolderCheckFails()
+        Dim root = MakeContent()
+        Using older As New Form1
+            older.Show()
+            older.btnContentConverter.PerformClick()
+            ' A file where the folder should be: its subfolders can be neither listed nor created.
+            older.txtLocationOfConvertFiles.Text = Path.Combine(root, "maps/guide.ditamap")
+            older.BackgroundWorker1 = New UiThreadWorker()
+            Using d As New Dialogs("OK", "OK", "OK")
+                older.btnBeginConversion.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() Not older.BackgroundWorker1.IsBusy))
+                Assert.StartsWith("57: ", d.Seen.Single())
+            End Using
+            Assert.True(older.btnBeginConversion.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyLocationIsRefusedWithoutTheCompletionDialog()
         Dim root = MakeContent()
         Const Refusal As String = "You must select the location of the files to convert."
