@@ -104,12 +104,15 @@ Public Class Form1
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
         If txtLocationOfConvertFiles.Text = "" Then
-            MsgBox("You must select the location of the files to convert.", vbExclamation)
-            With txtLocationOfConvertFiles
-                .Text = "Select the location of the files to convert.  -->"
-                .TextAlign = HorizontalAlignment.Right
-                .ForeColor = Color.Red
-            End With
+            ' The refusal runs on the window's thread, which owns the box it changes.
+            Invoke(New MethodInvoker(Sub()
+                                         MsgBox("You must select the location of the files to convert.", vbExclamation)
+                                         With txtLocationOfConvertFiles
+                                             .Text = "Select the location of the files to convert.  -->"
+                                             .TextAlign = HorizontalAlignment.Right
+                                             .ForeColor = Color.Red
+                                         End With
+                                     End Sub))
             CancelStatus = True
             Exit Sub
         Else
@@ -311,6 +314,9 @@ Public Class Form1
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ToolStripProgressBar1.Visible = False
         If e.Error IsNot Nothing Then
+            btnBeginConversion.Enabled = True
+            picWaitLoader.Visible = False
+            lblPleaseWait.Visible = False
             MessageBox.Show(e.Error.Message)
         Else
             If e.Cancelled Then
@@ -514,31 +520,31 @@ errHandler:
 
         ' Change files to .xml from .dita in the concepts folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\concepts", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the conrefs folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\conrefs", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the references folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\references", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the tasks folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\tasks", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the topics folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\topics", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
