@@ -104,12 +104,15 @@ Public Class Form1
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
         If txtLocationOfConvertFiles.Text = "" Then
-            MsgBox("You must select the location of the files to convert.", vbExclamation)
-            With txtLocationOfConvertFiles
-                .Text = "Select the location of the files to convert.  -->"
-                .TextAlign = HorizontalAlignment.Right
-                .ForeColor = Color.Red
-            End With
+            ' The refusal runs on the window's thread, which owns the box it changes.
+            Invoke(New MethodInvoker(Sub()
+                                         MsgBox("You must select the location of the files to convert.", vbExclamation)
+                                         With txtLocationOfConvertFiles
+                                             .Text = "Select the location of the files to convert.  -->"
+                                             .TextAlign = HorizontalAlignment.Right
+                                             .ForeColor = Color.Red
+                                         End With
+                                     End Sub))
             CancelStatus = True
             Exit Sub
         Else
@@ -311,6 +314,9 @@ Public Class Form1
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ToolStripProgressBar1.Visible = False
         If e.Error IsNot Nothing Then
+            btnBeginConversion.Enabled = True
+            picWaitLoader.Visible = False
+            lblPleaseWait.Visible = False
             MessageBox.Show(e.Error.Message)
         Else
             If e.Cancelled Then
@@ -479,8 +485,15 @@ errHandler:
             If DialogResult = Windows.Forms.DialogResult.OK Then
                 Resume Next
             Else
+                btnBeginConversion.Enabled = True
+                CancelStatus = True
                 Exit Sub
             End If
+        ElseIf strLocationOfFiles <> "" Then
+            ' An empty location is left to the worker, which refuses it.
+            MsgBox(Err.Number & ": " & Err.Description)
+            btnBeginConversion.Enabled = True
+            CancelStatus = True
         End If
     End Sub
 
@@ -507,31 +520,31 @@ errHandler:
 
         ' Change files to .xml from .dita in the concepts folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\concepts", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the conrefs folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\conrefs", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the references folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\references", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the tasks folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\tasks", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
         ' Change files to .xml from .dita in the topics folder
         For Each foundFile As String In Directory.GetFiles(Me.txtLocationOfConvertFiles.Text & "\topics", "*.dita")
-            newFilename = foundFile.Replace(varOldFileExt, varNewFileExt)
+            newFilename = Path.ChangeExtension(foundFile, varNewFileExt)
             File.Move(foundFile, newFilename)
         Next
 
@@ -777,12 +790,13 @@ errHandler:
             contents = contents.Replace(strditaTask, strxmlTask)
             contents = contents.Replace(strditaReference, strxmlReference)
             contents = contents.Replace(strConrefs, strConrefsRemoveLocation)
-            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
+            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE reference")
             contents = contents.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
-            contents = contents.Replace("<body", "<conbody")
-            contents = contents.Replace("/body>", "/conbody>")
-            contents = contents.Replace("/topic>", "/concept>")
-            contents = contents.Replace("topic.dtd", "concept.dtd")
+            contents = contents.Replace("<body", "<refbody")
+            contents = contents.Replace("/body>", "/refbody>")
+            contents = contents.Replace("<topic", "<reference")
+            contents = contents.Replace("/topic>", "/reference>")
+            contents = contents.Replace("topic.dtd", "reference.dtd")
             contents = contents.Replace(".dita""", ".xml""")
             contents = contents.Replace(".dita#", ".xml#")
 
@@ -806,12 +820,13 @@ errHandler:
             contents = contents.Replace(strditaTask, strxmlTask)
             contents = contents.Replace(strditaReference, strxmlReference)
             contents = contents.Replace(strConrefs, strConrefsRemoveLocation)
-            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE concept")
+            contents = contents.Replace("<!DOCTYPE topic", "<!DOCTYPE task")
             contents = contents.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
-            contents = contents.Replace("<body", "<conbody")
-            contents = contents.Replace("/body>", "/conbody>")
-            contents = contents.Replace("/topic>", "/concept>")
-            contents = contents.Replace("topic.dtd", "concept.dtd")
+            contents = contents.Replace("<body", "<taskbody")
+            contents = contents.Replace("/body>", "/taskbody>")
+            contents = contents.Replace("<topic", "<task")
+            contents = contents.Replace("/topic>", "/task>")
+            contents = contents.Replace("topic.dtd", "task.dtd")
             contents = contents.Replace(".dita""", ".xml""")
             contents = contents.Replace(".dita#", ".xml#")
 
@@ -839,6 +854,7 @@ errHandler:
             contents = contents.Replace("""http://docs.oasis-open.org/dita/v1.1/OS/dtd/topic.dtd""", "topic.dtd")
             contents = contents.Replace("<body", "<conbody")
             contents = contents.Replace("/body>", "/conbody>")
+            contents = contents.Replace("<topic", "<concept")
             contents = contents.Replace("/topic>", "/concept>")
             contents = contents.Replace("topic.dtd", "concept.dtd")
             contents = contents.Replace(".dita""", ".xml""")
@@ -1032,7 +1048,8 @@ errHandler:
             text = text.Replace(strditaConcept, strxmlConcept)
             text = text.Replace(strditaTask, strxmlTask)
             text = text.Replace(strditaReference, strxmlReference)
-            text = text.Replace(".dita", ".xml")
+            text = text.Replace(".dita""", ".xml""")
+            text = text.Replace(".dita#", ".xml#")
 
             ' Write modifications of 'text' to the same spot.
             ' (Default encoding is UTF-8)
