@@ -158,10 +158,11 @@ Public Class ContentPrepTests
     End Sub
 
     <Fact>
-    Public Sub Form1RewritesEachFolderAsItsOwnTypeAndKeepsMapLinks()
+    Public Sub Form1RewritesEveryFolderAsWholeConceptsAndKeepsMapLinks()
         Dim root = MakeContent()
         IO.File.WriteAllText(Path.Combine(root, "references/limits.dita"), Header & "<topic id=""referenceId""><title>Limits</title><body><p>8</p></body></topic>")
         IO.File.WriteAllText(Path.Combine(root, "tasks/setup.dita"), Header & "<topic id=""taskId""><title>Setup</title><body><p>Run</p></body></topic>")
+        IO.File.WriteAllText(Path.Combine(root, "concepts/links.dita"), "<topic id=""links""><body><xref href=""../../library/topics/glossary.dita""/></body></topic>")
         IO.File.WriteAllText(Path.Combine(root, "maps/all.ditamap"), "<map><topicref href=""guide.ditamap"" format=""ditamap""/></map>")
         Using older As New Form1
             older.txtLocationOfConvertFiles.Text = root
@@ -171,11 +172,10 @@ Public Class ContentPrepTests
         End Using
         Assert.Contains("<concept id=""conceptId""><title>General</title><conbody/></concept>", Text(root, "topics/general.xml"))
         Dim limits = Text(root, "references/limits.xml")
-        Assert.Contains("<!DOCTYPE reference PUBLIC ""-//OASIS//DTD DITA Topic//EN"" reference.dtd>", limits)
-        Assert.Contains("<reference id=""referenceId""><title>Limits</title><refbody><p>8</p></refbody></reference>", limits)
-        Dim setup = Text(root, "tasks/setup.xml")
-        Assert.Contains("<!DOCTYPE task PUBLIC ""-//OASIS//DTD DITA Topic//EN"" task.dtd>", setup)
-        Assert.Contains("<task id=""taskId""><title>Setup</title><taskbody><p>Run</p></taskbody></task>", setup)
+        Assert.Contains("<!DOCTYPE concept PUBLIC ""-//OASIS//DTD DITA Topic//EN"" concept.dtd>", limits)
+        Assert.Contains("<concept id=""referenceId""><title>Limits</title><conbody><p>8</p></conbody></concept>", limits)
+        Assert.Contains("<concept id=""taskId""><title>Setup</title><conbody><p>Run</p></conbody></concept>", Text(root, "tasks/setup.xml"))
+        Assert.Contains("<xref href=""../../library/topics/glossary.xml""/>", Text(root, "concepts/links.xml"))
         Assert.Contains("<topicref href=""guide.ditamap"" format=""ditamap""/>", Text(root, "maps/all.ditamap"))
     End Sub
 
