@@ -551,7 +551,7 @@ errHandler:
         Exit Sub
 
 errHandler:
-        MsgBox(Err.Number & ": " & Err.Description)
+        Invoke(New Action(Of String)(Sub(message) MsgBox(message)), Err.Number & ": " & Err.Description)
         Exit Sub
     End Sub
 
@@ -1013,11 +1013,10 @@ errHandler:
         If Err.Number = 0 Then
             Exit Sub
         ElseIf Err.Number = 57 Then
-            MsgBox("Duplicate files were identified when moving topic files to the concepts folder." & vbCrLf & vbCrLf & _
+            Invoke(New Action(Of String)(Sub(message) MsgBox(message, vbExclamation, "SelvoTix DITA Tools - Duplicate files found")),
+                   "Duplicate files were identified when moving topic files to the concepts folder." & vbCrLf & vbCrLf & _
                    "You will need to verify that you want the files in:      " & Me.txtLocationOfConvertFiles.Text & "\topics" & vbCrLf & _
-                   "to be moved to: " & vbCrLf & "     " & Me.txtLocationOfConvertFiles.Text & "\concepts" & vbCrLf & "and then move them manually.",
-                   vbExclamation,
-                   "SelvoTix DITA Tools - Duplicate files found")
+                   "to be moved to: " & vbCrLf & "     " & Me.txtLocationOfConvertFiles.Text & "\concepts" & vbCrLf & "and then move them manually.")
             Exit Sub
         End If
     End Sub
@@ -1073,7 +1072,7 @@ errHandler:
             content = File.ReadAllText(filePath)
             Dim filename As String = Path.GetFileName(filePath)
             Dim fixedFilePath As String = strVarConcepts & "\" & filename
-            Dim renamedFilePath As String = fixedFilePath.Replace(".xml", "")
+            Dim renamedFilePath As String = Path.ChangeExtension(fixedFilePath, Nothing)
             File.Move(filePath, renamedFilePath)
         Next
 
@@ -1082,7 +1081,7 @@ errHandler:
             content = File.ReadAllText(filePath)
             Dim filename As String = Path.GetFileName(filePath)
             Dim fixedFilePath As String = strVarConrefs & "\" & filename
-            Dim renamedFilePath As String = fixedFilePath.Replace(".xml", "")
+            Dim renamedFilePath As String = Path.ChangeExtension(fixedFilePath, Nothing)
             File.Move(filePath, renamedFilePath)
         Next
 
@@ -1091,7 +1090,7 @@ errHandler:
             content = File.ReadAllText(filePath)
             Dim filename As String = Path.GetFileName(filePath)
             Dim fixedFilePath As String = strVarReferences & "\" & filename
-            Dim renamedFilePath As String = fixedFilePath.Replace(".xml", "")
+            Dim renamedFilePath As String = Path.ChangeExtension(fixedFilePath, Nothing)
             File.Move(filePath, renamedFilePath)
         Next
 
@@ -1100,7 +1099,7 @@ errHandler:
             content = File.ReadAllText(filePath)
             Dim filename As String = Path.GetFileName(filePath)
             Dim fixedFilePath As String = strVarTasks & "\" & filename
-            Dim renamedFilePath As String = fixedFilePath.Replace(".xml", "")
+            Dim renamedFilePath As String = Path.ChangeExtension(fixedFilePath, Nothing)
             File.Move(filePath, renamedFilePath)
         Next
 
