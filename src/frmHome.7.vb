@@ -56,7 +56,7 @@ Partial Public Class frmHome
     End Sub
 
     Private Sub btnProfileGo_Click(sender As Object, e As EventArgs) Handles btnProfileGo.Click
-        BackgroundWorker3.RunWorkerAsync()
+        If Not BackgroundWorker3.IsBusy Then BackgroundWorker3.RunWorkerAsync({lstProfiles.FocusedItem, txtProfileName1.Text, txtProfileStagingLoc1.Text, txtProfilePubLoc1.Text})
 
     End Sub
 

@@ -6,17 +6,19 @@ Partial Public Class frmHome
 
     ''' <summary>
     ''' Archives the chosen target folder into a timestamped zip, clears it, then copies the
-    ''' source folder's files and subfolders into it. Any error jumps to L1.
+    ''' source folder's files and subfolders into it. Any error jumps to L1. e.Argument holds the
+    ''' focused profile row and the name, staging and production boxes, read on the UI thread by
+    ''' btnProfileGo_Click; controls are set through SetOnUiThread.
     ''' </summary>
     Private Sub BackgroundWorker3_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker3.DoWork
         On Error GoTo L1
-        Me.Cursor = Cursors.WaitCursor
-        ProgressBar1.Visible = True
+        SetOnUiThread(Me, "Cursor", Cursors.WaitCursor)
+        SetOnUiThread(ProgressBar1, "Visible", True)
         Dim ProfilePubLoc As String
         Dim ProfileZipContent As String
         ' With no focused row this raises error 91, which L1 reports as a missing profile
         ' selection.
-        ProfilePubLoc = lstProfiles.FocusedItem.SubItems(1).Text
+        ProfilePubLoc = e.Argument(0).SubItems(1).Text
         ProfileZipContent = ""
         Dim sourceDirectory2 As New System.IO.DirectoryInfo(ProfilePubLoc)
         Dim dtNow2 As DateTime = System.DateTime.Now
@@ -26,13 +28,13 @@ Partial Public Class frmHome
         Dim dtNowFormat2 As String = System.DateTime.Now.ToString("yyyyMMdd-HHmm")
         dtNow2.ToString(dtFormat2)
         ' ZipArchiveLocation is joined without a separator, so it must end with one.
-        Dim zipFileName2 As String = My.Settings.ZipArchiveLocation & txtProfileName1.Text & "_" & dtNowFormat2 & ".zip"
+        Dim zipFileName2 As String = My.Settings.ZipArchiveLocation & e.Argument(1) & "_" & dtNowFormat2 & ".zip"
         If chkStaging.Checked Then
-            ProfileZipContent = lstProfiles.FocusedItem.SubItems(2).Text
+            ProfileZipContent = e.Argument(0).SubItems(2).Text
         End If
         ' Checked after staging, so production wins when both boxes are ticked.
         If chkProduction.Checked Then
-            ProfileZipContent = lstProfiles.FocusedItem.SubItems(3).Text
+            ProfileZipContent = e.Argument(0).SubItems(3).Text
         End If
         Dim zipContentLocation2 As String = ProfileZipContent
         If chkProduction.Checked = False And chkStaging.Checked = False Then
@@ -40,21 +42,21 @@ Partial Public Class frmHome
             msg = "You must select to publish to Staging or Production."
             title = "Publishing Assistant"
             MsgBox(msg, MsgBoxStyle.Exclamation, title)
-            Me.Cursor = Cursors.Default
+            SetOnUiThread(Me, "Cursor", Cursors.Default)
             e.Cancel = True
             Exit Sub
         End If
         BackgroundWorker3.ReportProgress(35)
 
-        lblPublishProgress.Text = "Archiving existing published content... please wait."
+        SetOnUiThread(lblPublishProgress, "Text", "Archiving existing published content... please wait.")
         If Not System.IO.Directory.Exists(My.Settings.ZipArchiveLocation) Then
             System.IO.Directory.CreateDirectory(My.Settings.ZipArchiveLocation)
         End If
         ' The archive is made before the target is cleared; if zipping fails, the clear below
         ' does not run.
         System.IO.Compression.ZipFile.CreateFromDirectory(zipContentLocation2, zipFileName2)
-        lblPublishProgress.Text = "Finsihed archiving... publishing new content..."
-        lblProgressPercent.Text = "Archiving existing content..."
+        SetOnUiThread(lblPublishProgress, "Text", "Finsihed archiving... publishing new content...")
+        SetOnUiThread(lblProgressPercent, "Text", "Archiving existing content...")
         BackgroundWorker3.ReportProgress(50)
         DeleteDirectory(ProfileZipContent)
         BackgroundWorker3.ReportProgress(60)
@@ -70,14 +72,14 @@ L0:
             ' now check whether its a file or a folder and take action accordingly
             If TypeOf fi Is System.IO.FileInfo Then System.IO.File.Copy(fi.FullName, dest, True) Else My.Computer.FileSystem.CopyDirectory(fi.FullName, dest, True)
         Next
-        Dim strProfile = txtProfileName1.Text
+        Dim strProfile = e.Argument(1)
         Dim strTargetLoc = ""
         If chkStaging.Checked Then
-            strTargetLoc = txtProfileStagingLoc1.Text
+            strTargetLoc = e.Argument(2)
         ElseIf chkProduction.Checked Then
-            strTargetLoc = txtProfilePubLoc1.Text
+            strTargetLoc = e.Argument(3)
         End If
-        lblPublishProgress.Visible = False
+        SetOnUiThread(lblPublishProgress, "Visible", False)
         BackgroundWorker3.ReportProgress(100)
 
 ' Normal completion also falls through to here, with Err.Number 0.
@@ -85,10 +87,10 @@ L1:
         Select Case Err.Number
             Case 0, 20
                 Resume Next
-            ' Only asked when zip output is ticked; choosing Yes clears the target and resumes
-            ' copying at L0 with no archive made.
-            Case 57
-                If chkZipOutput.Checked Then
+            ' Only asked when zip output is ticked and the target folder is missing, so there is
+            ' nothing to archive; choosing Yes resumes copying at L0, which creates it.
+            Case 76
+                If chkZipOutput.Checked And Not Directory.Exists(zipContentLocation2) Then
                     Dim style As MsgBoxStyle
                     Dim title, msg As String
                     Dim mymsg As MsgBoxResult
@@ -103,6 +105,9 @@ L1:
                     ElseIf mymsg = vbNo Then
                         e.Cancel = True
                     End If
+                Else
+                    MsgBox(Err.Number & ": " & Err.Description, MsgBoxStyle.OkOnly)
+                    e.Cancel = True
                 End If
             Case 91
                 Dim style As MsgBoxStyle
@@ -122,6 +127,17 @@ L1:
                 e.Cancel = True
                 Exit Select
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Sets a property of a control on the thread that made it, as DoWork runs on a worker thread.
+    ''' </summary>
+    Private Sub SetOnUiThread(target As Control, propertyName As String, value As Object)
+        If InvokeRequired Then
+            Invoke(New Action(Of Control, String, Object)(AddressOf SetOnUiThread), target, propertyName, value)
+        Else
+            target.GetType().GetProperty(propertyName).SetValue(target, value)
+        End If
     End Sub
 
     Private Sub BackgroundWorker3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted

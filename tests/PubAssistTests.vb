@@ -109,11 +109,13 @@ Public Class PubAssistTests
     End Sub
 
     ''' <summary>
-    ''' Presses Publish and waits for the worker to finish; returns the boxes shown. One more box
-    ''' than expected is answered too, so that a wrong extra box is seen rather than left open.
+    ''' Presses Publish and waits for the worker to finish; returns the boxes shown, each answered
+    ''' Yes where it asks, else OK. One more box than expected is answered too, so that a wrong
+    ''' extra box is seen rather than left open.
     ''' </summary>
     Private Function Publish(home As frmHome) As List(Of String)
-        Using d As New Dialogs("OK", "OK")
+        Dim answer As New Action(Of Form)(Sub(box) Dialogs.Buttons(box).First(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text.Replace("&", "") = "OK").PerformClick())
+        Using d As New Dialogs(answer, answer, answer)
             home.btnProfileGo.PerformClick()
             Assert.True(Dialogs.WaitFor(Function() Not home.BackgroundWorker3.IsBusy))
             Return d.Seen
@@ -152,6 +154,40 @@ Public Class PubAssistTests
     End Sub
 
     <Fact>
+    Public Sub PublishAsksOnlyForAMissingTargetAndKeepsATargetItCannotArchive()
+        Dim folder = Scratch.NewFolder()
+        Dim source = Path.Combine(folder, "src")
+        Dim staging = Path.Combine(folder, "staging")
+        Dim archives = Path.Combine(folder, "archives")
+        Directory.CreateDirectory(source)
+        File.WriteAllText(Path.Combine(source, "a.html"), "new")
+        RalleVan.My.MySettings.Default.ZipArchiveLocation = archives & "/"
+        Dim home = OpenPubAssist()
+        Try
+            AddProfile(home, "Guide", source, staging, Path.Combine(folder, "prod"))
+            SelectProfile(home, 0)
+            home.chkStaging.Checked = True
+
+            Dim seen = Publish(home)
+            Assert.Equal(2, seen.Count)
+            Assert.StartsWith("Your selected output folder (" & staging & ") could not be located", seen(0))
+            Assert.StartsWith("Guide has been successfully published", seen(1))
+            Assert.True(File.Exists(Path.Combine(staging, "a.html")))
+
+            ' An archive of this minute's name is already there, so the target cannot be archived.
+            File.WriteAllText(Path.Combine(staging, "kept.html"), "kept")
+            For Each stamp In {DateTime.Now, DateTime.Now.AddMinutes(1)}
+                File.WriteAllText(Path.Combine(archives, "Guide_" & stamp.ToString("yyyyMMdd-HHmm") & ".zip"), "")
+            Next
+            seen = Publish(home)
+            Assert.StartsWith("57: ", Assert.Single(seen))
+            Assert.True(File.Exists(Path.Combine(staging, "kept.html")))
+        Finally
+            home.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub PublishWithoutProfileOrTargetIsRefusedWithoutSuccessMessage()
         Scratch.NewFolder()
         Dim home = OpenPubAssist()
@@ -163,6 +199,35 @@ Public Class PubAssistTests
             SelectProfile(home, 0)
             home.chkStaging.Checked = False
             Assert.Equal({"You must select to publish to Staging or Production."}, Publish(home))
+        Finally
+            home.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PublishPressedAgainWhileBusyIsIgnored()
+        Scratch.NewFolder()
+        Dim home = OpenPubAssist()
+        Try
+            AddProfile(home, "Guide", "/src", "/stage", "/prod")
+            SelectProfile(home, 0)
+            Dim failure As Exception = Nothing
+            ' The worker is busy while its box is open; Publish is clicked again before OK (the
+            ' click is raised, as mono disables the window while any box is open).
+            Dim pressAgain As New Action(Of Form)(Sub(box)
+                                                      Try
+                                                          Raise(home.btnProfileGo, "OnClick", EventArgs.Empty)
+                                                      Catch ex As Exception
+                                                          failure = ex
+                                                      End Try
+                                                      Dialogs.Buttons(box).First().PerformClick()
+                                                  End Sub)
+            Using d As New Dialogs(pressAgain, "OK")
+                home.btnProfileGo.PerformClick()
+                Assert.True(Dialogs.WaitFor(Function() Not home.BackgroundWorker3.IsBusy))
+                Assert.Equal({"You must select to publish to Staging or Production."}, d.Seen)
+            End Using
+            Assert.Null(failure)
         Finally
             home.Close()
         End Try
