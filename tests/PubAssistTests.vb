@@ -122,6 +122,16 @@ Public Class PubAssistTests
         End Using
     End Function
 
+    ''' <summary>Opens Pub Assist with a profile Guide selected and Staging ticked.</summary>
+    Private Function OpenGuideForStaging(folder As String, source As String, staging As String) As frmHome
+        RalleVan.My.MySettings.Default.ZipArchiveLocation = Path.Combine(folder, "archives") & "/"
+        Dim home = OpenPubAssist()
+        AddProfile(home, "Guide", source, staging, Path.Combine(folder, "prod"))
+        SelectProfile(home, 0)
+        home.chkStaging.Checked = True
+        Return home
+    End Function
+
     <Fact>
     Public Sub PublishArchivesTheTargetThenMakesItHoldExactlyTheSource()
         Dim folder = Scratch.NewFolder()
@@ -133,13 +143,8 @@ Public Class PubAssistTests
         Directory.CreateDirectory(Path.Combine(staging, "old"))
         File.WriteAllText(Path.Combine(staging, "old.html"), "old")
         File.WriteAllText(Path.Combine(staging, "old", "x.txt"), "old")
-        RalleVan.My.MySettings.Default.ZipArchiveLocation = Path.Combine(folder, "archives") & "/"
-        Dim home = OpenPubAssist()
+        Dim home = OpenGuideForStaging(folder, source, staging)
         Try
-            AddProfile(home, "Guide", source, staging, Path.Combine(folder, "prod"))
-            SelectProfile(home, 0)
-            home.chkStaging.Checked = True
-
             Dim seen = Publish(home)
 
             Assert.Equal({"Guide has been successfully published to: " & vbCrLf & staging & "!"}, seen)
@@ -158,16 +163,10 @@ Public Class PubAssistTests
         Dim folder = Scratch.NewFolder()
         Dim source = Path.Combine(folder, "src")
         Dim staging = Path.Combine(folder, "staging")
-        Dim archives = Path.Combine(folder, "archives")
         Directory.CreateDirectory(source)
         File.WriteAllText(Path.Combine(source, "a.html"), "new")
-        RalleVan.My.MySettings.Default.ZipArchiveLocation = archives & "/"
-        Dim home = OpenPubAssist()
+        Dim home = OpenGuideForStaging(folder, source, staging)
         Try
-            AddProfile(home, "Guide", source, staging, Path.Combine(folder, "prod"))
-            SelectProfile(home, 0)
-            home.chkStaging.Checked = True
-
             Dim seen = Publish(home)
             Assert.Equal(2, seen.Count)
             Assert.StartsWith("Your selected output folder (" & staging & ") could not be located", seen(0))
@@ -177,7 +176,7 @@ Public Class PubAssistTests
             ' An archive of this minute's name is already there, so the target cannot be archived.
             File.WriteAllText(Path.Combine(staging, "kept.html"), "kept")
             For Each stamp In {DateTime.Now, DateTime.Now.AddMinutes(1)}
-                File.WriteAllText(Path.Combine(archives, "Guide_" & stamp.ToString("yyyyMMdd-HHmm") & ".zip"), "")
+                File.WriteAllText(Path.Combine(folder, "archives", "Guide_" & stamp.ToString("yyyyMMdd-HHmm") & ".zip"), "")
             Next
             seen = Publish(home)
             Assert.StartsWith("57: ", Assert.Single(seen))
@@ -206,11 +205,9 @@ Public Class PubAssistTests
 
     <Fact>
     Public Sub PublishPressedAgainWhileBusyIsIgnored()
-        Scratch.NewFolder()
-        Dim home = OpenPubAssist()
+        Dim home = OpenGuideForStaging(Scratch.NewFolder(), "/src", "/stage")
+        home.chkStaging.Checked = False
         Try
-            AddProfile(home, "Guide", "/src", "/stage", "/prod")
-            SelectProfile(home, 0)
             Dim failure As Exception = Nothing
             ' The worker is busy while its box is open; Publish is clicked again before OK (the
             ' click is raised, as mono disables the window while any box is open).
