@@ -101,19 +101,19 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub UpdatePanelDownloadsTheNewSetupIntoTheChosenFolder()
-        Serve(ToolVersionFile, "9.9.9.9")
+        Serve(ToolVersionFile, "9.9/9.9")
         Serve("Help/SelvoTix_Tools/RalleVan/release/setup.exe", "new setup")
         Using home As New frmHome()
             home.Show()
             home.StripStatusVersion.PerformClick()
             Assert.True(home.pnlDITAToolsUpdate.Visible)
-            Assert.Equal("9.9.9.9", home.lblNewVersion.Text)
+            Assert.Equal("9.9/9.9", home.lblNewVersion.Text)
             Assert.True(home.btnUpdate.Visible)
 
-            Using New Dialogs(New Action(Of Form)(AddressOf ChooseFirstFolder))
+            Using New Dialogs(New Action(Of Form)(AddressOf ChooseFirstFolder), "OK")
                 home.btnUpdate.PerformClick()
             End Using
-            Dim setup = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "RalleVan_9.9.9.9.exe")
+            Dim setup = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "RalleVan_9.9_9.9.exe")
             Assert.Equal("new setup" & vbLf, File.ReadAllText(setup))
             Assert.Equal("Download complete!", home.lblDownloading.Text)
             Assert.True(home.btnOpenDlownloadLocation.Visible)
