@@ -46,9 +46,6 @@ Public Class frmContentCrawler
         ' The form starts 590 wide, which hides ListView2, ListView1 and Button3 (x = 615 and
         ' beyond). PictureBox1_Click widens it to show them.
         Me.Size = New System.Drawing.Size(590, 477)
-        ' DoWork updates labels, list views, the grid and the cursor directly from the worker
-        ' thread. This setting stops WinForms from throwing on those cross-thread calls.
-        CheckForIllegalCrossThreadCalls = False
         picWait.Visible = False
         lblWait.Visible = False
         lblProcessingDetails.Visible = False
@@ -73,6 +70,9 @@ Public Class frmContentCrawler
             picWait.Visible = True
             lblWait.Visible = True
             lblProcessingDetails.Visible = True
+            ListView1.Items.Clear()
+            ListView2.Items.Clear()
+            DataGridView1.Rows.Clear()
             'Run background worker 
             BackgroundWorker1.RunWorkerAsync()
         End If
@@ -110,10 +110,13 @@ ErrHandler:
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
         ' Any failing statement is skipped and the run carries on, so one bad file does not stop
-        ' the crawl. Err keeps the last error for the message box at the end.
+        ' the crawl. A failed copy shows in its row; Err keeps the last error since then for the
+        ' message box at the end. Controls are reached through Invoke, on the thread that owns them,
+        ' and handed to each lambda, as On Error allows no lambda that captures the form; the log
+        ' reads the finished grid.
         On Error Resume Next
 
-        Dim source As String = txtDitamap.Text
+        Dim source As String = CStr(Invoke(Function(t As TextBox) t.Text, txtDitamap))
         Dim destination As String = ContentLoadLocation & "\maps"
         Dim fInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(source)
 
@@ -124,19 +127,19 @@ ErrHandler:
         Dim ditamapName As String = fInfo.Name
         Dim DestinationPathAndName As String = ContentLoadLocation & "\maps\" & ditamapName
 
-        Dim DevFolderLocation As String = (txtDevFolder.Text)
+        Dim DevFolderLocation As String = CStr(Invoke(Function(t As TextBox) t.Text, txtDevFolder))
         Dim DevConceptsFolderPath As String = DevFolderLocation & "\concepts\"
         Dim currentPath As String = ""
 
-        lblProcessingDetails.Text = "Processing DITAMAP..."
+        Invoke(Sub(l As Label) l.Text = "Processing DITAMAP...", lblProcessingDetails)
 
         'Copy ditamap to preferred location
         My.Computer.FileSystem.CopyFile(source, DestinationPathAndName)
 
-        Me.Cursor = Cursors.WaitCursor
+        Invoke(Sub(f As Form) f.Cursor = Cursors.WaitCursor, Me)
 
         'Create an instance of XmlTextReader
-        Dim reader As New XmlTextReader(txtDitamap.Text)
+        Dim reader As New XmlTextReader(source)
         ' With no resolver, the reader does not fetch the external DTD or entities that the map's
         ' DOCTYPE names.
         reader.XmlResolver = Nothing
@@ -153,7 +156,7 @@ ErrHandler:
                             If reader.Name = "href" Then
                                 filepath = reader.Value
 
-                                lblProcessingDetails.Text = "Processing DITAMAP... copying topicrefs..."
+                                Invoke(Sub(l As Label) l.Text = "Processing DITAMAP... copying topicrefs...", lblProcessingDetails)
 
                                 If filepath.Contains("../concepts/") Then
 
@@ -165,26 +168,27 @@ ErrHandler:
 
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
                                     currentPath = ContentLoadLocation & "\concepts\" & MapName
-                                    ' "Processed" records that the source file existed. A CopyFile
+                                    ' "Processed" records that the source file was copied. A CopyFile
                                     ' error on the next line is skipped by Resume Next and the row
-                                    ' is still added.
+                                    ' is added as "Not copied".
                                     If My.Computer.FileSystem.FileExists(newpath) Then
+                                        Err.Clear()
                                         My.Computer.FileSystem.CopyFile(newpath, currentPath)
                                         ' Slashes are normalised only for display, and only on
                                         ' this branch. "File not found" rows keep the forward
                                         ' slashes.
                                         newpath = newpath.Replace("/", "\")
-                                        ListView1.Items.Add(newpath)
-                                        DataGridView1.Rows.Add("Processed", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add(p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, s As String, p As String) g.Rows.Add(s, p), DataGridView1, If(Err.Number = 0, "Processed", "Not copied"), newpath)
                                     Else
-                                        ListView1.Items.Add("File not found..." & newpath)
-                                        DataGridView1.Rows.Add("File not found", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add("File not found..." & p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, p As String) g.Rows.Add("File not found", p), DataGridView1, newpath)
                                     End If
 
                                 End If
 
 
-                                lblProcessingDetails.Text = "Processing DITAMAP... copying tasks..."
+                                Invoke(Sub(l As Label) l.Text = "Processing DITAMAP... copying tasks...", lblProcessingDetails)
 
                                 If filepath.Contains("../tasks/") Then
 
@@ -193,18 +197,19 @@ ErrHandler:
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
                                     currentPath = ContentLoadLocation & "\tasks\" & MapName
                                     If My.Computer.FileSystem.FileExists(newpath) Then
+                                        Err.Clear()
                                         My.Computer.FileSystem.CopyFile(newpath, currentPath)
                                         newpath = newpath.Replace("/", "\")
-                                        ListView1.Items.Add(newpath)
-                                        DataGridView1.Rows.Add("Processed", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add(p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, s As String, p As String) g.Rows.Add(s, p), DataGridView1, If(Err.Number = 0, "Processed", "Not copied"), newpath)
                                     Else
-                                        ListView1.Items.Add("File not found..." & newpath)
-                                        DataGridView1.Rows.Add("File not found", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add("File not found..." & p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, p As String) g.Rows.Add("File not found", p), DataGridView1, newpath)
                                     End If
 
                                 End If
 
-                                lblProcessingDetails.Text = "Processing DITAMAP... copying topics..."
+                                Invoke(Sub(l As Label) l.Text = "Processing DITAMAP... copying topics...", lblProcessingDetails)
 
                                 If filepath.Contains("../topics/") Then
 
@@ -213,18 +218,19 @@ ErrHandler:
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
                                     currentPath = ContentLoadLocation & "\topics\" & MapName
                                     If My.Computer.FileSystem.FileExists(newpath) Then
+                                        Err.Clear()
                                         My.Computer.FileSystem.CopyFile(newpath, currentPath)
                                         newpath = newpath.Replace("/", "\")
-                                        ListView1.Items.Add(newpath)
-                                        DataGridView1.Rows.Add("Processed", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add(p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, s As String, p As String) g.Rows.Add(s, p), DataGridView1, If(Err.Number = 0, "Processed", "Not copied"), newpath)
                                     Else
-                                        ListView1.Items.Add("File not found..." & newpath)
-                                        DataGridView1.Rows.Add("File not found", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add("File not found..." & p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, p As String) g.Rows.Add("File not found", p), DataGridView1, newpath)
                                     End If
 
                                 End If
 
-                                lblProcessingDetails.Text = "Processing DITAMAP... copying references..."
+                                Invoke(Sub(l As Label) l.Text = "Processing DITAMAP... copying references...", lblProcessingDetails)
 
                                 If filepath.Contains("../references/") Then
 
@@ -233,13 +239,14 @@ ErrHandler:
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
                                     currentPath = ContentLoadLocation & "\references\" & MapName
                                     If My.Computer.FileSystem.FileExists(newpath) Then
+                                        Err.Clear()
                                         My.Computer.FileSystem.CopyFile(newpath, currentPath)
                                         newpath = newpath.Replace("/", "\")
-                                        ListView1.Items.Add(newpath)
-                                        DataGridView1.Rows.Add("Processed", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add(p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, s As String, p As String) g.Rows.Add(s, p), DataGridView1, If(Err.Number = 0, "Processed", "Not copied"), newpath)
                                     Else
-                                        ListView1.Items.Add("File not found..." & newpath)
-                                        DataGridView1.Rows.Add("File not found", newpath)
+                                        Invoke(Sub(l As ListView, p As String) l.Items.Add("File not found..." & p), ListView1, newpath)
+                                        Invoke(Sub(g As DataGridView, p As String) g.Rows.Add("File not found", p), DataGridView1, newpath)
                                     End If
 
                                 End If
@@ -255,19 +262,23 @@ ErrHandler:
 
             End Select
         End While
+        reader.Close()
 
         ' ListView2 is sorted ascending, so the second pass visits files alphabetically. Looping
         ' over this copy lets the image pass add rows to ListView1 without changing the collection
         ' being enumerated.
-        For Each item As ListViewItem In ListView1.Items
-            ListView2.Items.Add(item.Text)
-        Next
+        Invoke(Sub(list1 As ListView, list2 As ListView)
+                   For Each item As ListViewItem In list1.Items
+                       list2.Items.Add(item.Text)
+                   Next
+               End Sub, ListView1, ListView2)
 
-        For Each item As ListViewItem In ListView2.Items
+        For Each item As ListViewItem In CType(Invoke(Function(l As ListView) l.Items.Cast(Of ListViewItem).ToArray(), ListView2), ListViewItem())
             Dim linePath As String = item.Text
 
-            ' Each entry's text is opened as an XML file. That includes the entries listed as
-            ' "File not found...".
+            ' Each copied entry's text is opened as an XML file. The entries listed as
+            ' "File not found..." hold no file to open.
+            If linePath.StartsWith("File not found...") Then Continue For
             Dim topicReader As New XmlTextReader(linePath)
             topicReader.XmlResolver = Nothing
 
@@ -279,7 +290,7 @@ ErrHandler:
                                 If (topicReader.Name) = "href" Then
                                     filepath = topicReader.Value
 
-                                    lblProcessingDetails.Text = "Processing CONCEPTS... identifying and copying images..."
+                                    Invoke(Sub(l As Label) l.Text = "Processing CONCEPTS... identifying and copying images...", lblProcessingDetails)
 
                                     'Check to see if image has been referenced
                                     If filepath.Contains("../images/") Then
@@ -293,13 +304,14 @@ ErrHandler:
                                         newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
                                         currentPath = ContentLoadLocation & "\images\" & MapName
                                         If My.Computer.FileSystem.FileExists(newpath) Then
+                                            Err.Clear()
                                             My.Computer.FileSystem.CopyFile(newpath, currentPath)
                                             newpath = newpath.Replace("/", "\")
-                                            ListView1.Items.Add(newpath)
-                                            DataGridView1.Rows.Add("Processed", newpath)
+                                            Invoke(Sub(l As ListView, p As String) l.Items.Add(p), ListView1, newpath)
+                                            Invoke(Sub(g As DataGridView, s As String, p As String) g.Rows.Add(s, p), DataGridView1, If(Err.Number = 0, "Processed", "Not copied"), newpath)
                                         Else
-                                            ListView1.Items.Add("File not found..." & newpath)
-                                            DataGridView1.Rows.Add("File not found", newpath)
+                                            Invoke(Sub(l As ListView, p As String) l.Items.Add("File not found..." & p), ListView1, newpath)
+                                            Invoke(Sub(g As DataGridView, p As String) g.Rows.Add("File not found", p), DataGridView1, newpath)
                                         End If
 
                                     End If
@@ -310,6 +322,7 @@ ErrHandler:
                         End If
                 End Select
             End While
+            topicReader.Close()
 
         Next
 
@@ -333,14 +346,14 @@ ErrHandler:
             Next
         End Using
 
-        Me.Cursor = Cursors.Default
-        picWait.Visible = False
-        lblWait.Text = "Process complete!"
-        lblProcessingDetails.Visible = False
-        btnSaveLog.Enabled = True
-        cbOpenContentLoadFolder.Enabled = True
+        Invoke(Sub(f As Form) f.Cursor = Cursors.Default, Me)
+        Invoke(Sub(c As Control) c.Visible = False, picWait)
+        Invoke(Sub(c As Control) c.Text = "Process complete!", lblWait)
+        Invoke(Sub(c As Control) c.Visible = False, lblProcessingDetails)
+        Invoke(Sub(c As Control) c.Enabled = True, btnSaveLog)
+        Invoke(Sub(c As Control) c.Enabled = True, cbOpenContentLoadFolder)
         If Err.Number = 0 Then
-            MsgBox(Err.Number & ": " & Err.Description)
+            MsgBox("Process complete!", vbInformation)
         Else
             MsgBox(Err.Number & ": " & Err.Description)
         End If

@@ -30,7 +30,9 @@ Public Class CrawlerTests
         Dim work = Scratch.NewFolder()
         Dim dev = MakeDev(work)
         Dim load = Path.Combine(work, "load")
-        Directory.CreateDirectory(load)
+        ' A task left by an earlier run: its copy fails and its row says so.
+        Directory.CreateDirectory(Path.Combine(load, "tasks"))
+        IO.File.WriteAllText(Path.Combine(load, "tasks", "t1.dita"), "old")
         ' The Content Prep location as its panel keeps it. The main window stays hidden: a modal
         ' box disables every open window, and mono's browsers in it then fail now and again.
         RalleVan.My.MySettings.Default.ContentLoadLocation = load
@@ -45,9 +47,11 @@ Public Class CrawlerTests
             End Using
             crawler.txtDitamap.Text = Path.Combine(dev, "maps", "dev.ditamap")
             crawler.BackgroundWorker1 = New UiThreadWorker()
-            Using New Dialogs("OK")
+            Using d As New Dialogs("OK")
                 crawler.btnCollectContent.PerformClick()
                 Assert.True(Dialogs.WaitFor(Function() Not crawler.BackgroundWorker1.IsBusy))
+                ' The missing topics are listed, not opened as files.
+                Assert.Equal({"Process complete!"}, d.Seen)
             End Using
 
             Dim found = Path.Combine(dev, "concepts", "c1.dita").Replace("/", "\")
@@ -55,7 +59,7 @@ Public Class CrawlerTests
                 Select(Function(r) CStr(r.Cells(0).Value) & "," & CStr(r.Cells(1).Value)).ToArray()
             Assert.Equal({"Processed," & found,
                           "File not found," & dev & "/concepts/nothere.dita",
-                          "Processed," & found.Replace("concepts\c1.dita", "tasks\t1.dita"),
+                          "Not copied," & found.Replace("concepts\c1.dita", "tasks\t1.dita"),
                           "Processed," & found.Replace("concepts\c1.dita", "topics\g1.dita"),
                           "Processed," & found.Replace("concepts\c1.dita", "references\r1.dita"),
                           "File not found," & dev & "/references/rgone.dita",
