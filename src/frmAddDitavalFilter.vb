@@ -85,6 +85,11 @@ Public Class frmAddDitavalFilter
                 fields(1) = "audience"
                 fields(2) = Me.lbAudience.SelectedItem.ToString
             End If
+            ' With nothing selected in the list, the error 91 above leaves the value unset.
+            If fields(2) Is Nothing Then
+                MsgBox("You must select a " & fields(1) & " to include or exclude. Please try again.")
+                Exit Sub
+            End If
 
             ' The columns are the action, the attribute name and the value.
             Dim lvItem As New ListViewItem(fields)

@@ -54,6 +54,26 @@ Public Class DitavalTests
     End Sub
 
     <Fact>
+    Public Sub AddFilterWithNothingSelectedAsksForASelectionAndAddsNoRow()
+        Scratch.NewFolder()
+        Dim home = OpenCreator()
+        Try
+            Using d As New Dialogs(CType(Sub(box As Form)
+                                             Dim dialog = CType(box, frmAddDitavalFilter)
+                                             dialog.rbIncludeProduct.Checked = True
+                                             ' Clicked once this step is done, so that the next answers the box.
+                                             dialog.BeginInvoke(New Action(AddressOf dialog.btnAdd.PerformClick))
+                                         End Sub, Action(Of Form)), "OK", "Cancel")
+                home.btnAddFilter.PerformClick()
+                Assert.Contains("You must select a product to include or exclude. Please try again.", d.Seen)
+            End Using
+            Assert.Equal(0, home.lvFilters.Items.Count)
+        Finally
+            home.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ANameWithoutExtensionGetsItFromTheWarningPanel()
         Dim folder = Scratch.NewFolder()
         Dim home = OpenCreator()
