@@ -71,7 +71,7 @@ Public Class frmSettings
                 ' Integer division plus one means the column never shows 0. For example, 0 bytes
                 ' shows 1, 1500 bytes shows 2, and exactly 2048 bytes shows 3.
                 .SubItems.Add(fiItem.Length \ 1024 + 1)
-                .SubItems.Add(fiItem.CreationTime)
+                .SubItems.Add(fiItem.LastWriteTime)
             End With
         Next
 
@@ -524,12 +524,14 @@ ErrorHandler:
         ' Every file in the archive folder and in all its subfolders goes to the Recycle Bin,
         ' whatever its extension. The folders themselves are kept, and OnlyErrorDialogs means no
         ' confirmation is asked first.
-        For Each foundfile As String In My.Computer.FileSystem.GetFiles(My.Settings.ZipArchiveLocation _
-        , FileIO.SearchOption.SearchAllSubDirectories, "*.*")
+        If My.Computer.FileSystem.DirectoryExists(My.Settings.ZipArchiveLocation) Then
+            For Each foundfile As String In My.Computer.FileSystem.GetFiles(My.Settings.ZipArchiveLocation _
+            , FileIO.SearchOption.SearchAllSubDirectories, "*.*")
 
-            FileIO.FileSystem.DeleteFile(foundfile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                FileIO.FileSystem.DeleteFile(foundfile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
 
-        Next
+            Next
+        End If
 
         ' Repeats the column setup from Load so the list looks the same after refilling.
         With lvArchives
@@ -542,14 +544,14 @@ ErrorHandler:
         End With
 
         Dim myDir = New IO.DirectoryInfo(txtZipArchiveLocation.Text)
-        Dim fi() As IO.FileInfo
+        Dim fi() As IO.FileInfo = {}
         Dim fiItem As IO.FileInfo
-        fi = myDir.GetFiles
+        If myDir.Exists Then fi = myDir.GetFiles
 
         For Each fiItem In fi
             With lvArchives.Items.Add(fiItem.Name)
                 .SubItems.Add(fiItem.Length \ 1024 + 1)
-                .SubItems.Add(fiItem.CreationTime)
+                .SubItems.Add(fiItem.LastWriteTime)
             End With
         Next
 
