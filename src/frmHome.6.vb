@@ -268,7 +268,7 @@ Err:
             Process.Start(txtDitavalName.Text)
         ElseIf rbShowInExplorer.Checked Then
             ' /select, opens Explorer on the containing folder with the file highlighted.
-            Shell("explorer /select," & txtDitavalName.Text, AppWinStyle.NormalFocus)
+            Shell("explorer /select,""" & txtDitavalName.Text & """", AppWinStyle.NormalFocus)
         End If
 
     End Sub
