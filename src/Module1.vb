@@ -50,10 +50,12 @@ Module Module1
         Dim key As String
         key = "SOFTWARE\\VB and VBA Program Settings\\SelvoTix DITA Tools\\Startup"
         ' Open the key to see if it exists, and if it doesn't set it up
-        If Registry.CurrentUser.OpenSubKey(key, True) Is Nothing Then
-            Registry.CurrentUser.CreateSubKey(key)
-            SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "FormHome")
-        End If
+        Using startupKey As RegistryKey = Registry.CurrentUser.OpenSubKey(key, True)
+            If startupKey Is Nothing Then
+                Registry.CurrentUser.CreateSubKey(key).Close()
+                SaveSetting("SelvoTix DITA Tools", "Startup", "StartupForm", "FormHome")
+            End If
+        End Using
 
     End Sub
 
