@@ -472,12 +472,16 @@ Err_Handler:
     'for lblSettings
     Private Sub lblSettings_MouseHover(sender As System.Object, e As System.EventArgs) Handles lblSettings.MouseHover
         Dim fntCurrent As New Font(lblSettings.Font.Name, lblSettings.Font.Size, FontStyle.Underline)
+        Dim fntOld As Font = lblSettings.Font
         lblSettings.Font = fntCurrent
+        fntOld.Dispose()
         Me.Cursor = Cursors.Hand
     End Sub
     Private Sub lblSettings_MouseLeave(sender As System.Object, e As System.EventArgs) Handles lblSettings.MouseLeave
         Dim fntCurrent As New Font(lblSettings.Font.Name, lblSettings.Font.Size, FontStyle.Regular)
+        Dim fntOld As Font = lblSettings.Font
         lblSettings.Font = fntCurrent
+        fntOld.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
 
