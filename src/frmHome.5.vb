@@ -510,12 +510,16 @@ Err_Handler:
     End Sub
     Private Sub lblHelp_MouseHover(sender As Object, e As EventArgs) Handles lblHelp.MouseHover
         Dim fntCurrent As New Font(lblHelp.Font.Name, lblSettings.Font.Size, FontStyle.Underline)
+        Dim fntOld As Font = lblHelp.Font
         lblHelp.Font = fntCurrent
+        fntOld.Dispose()
         Me.Cursor = Cursors.Hand
     End Sub
     Private Sub lblHelp_MouseLeave(sender As Object, e As EventArgs) Handles lblHelp.MouseLeave
         Dim fntCurrent As New Font(lblHelp.Font.Name, lblSettings.Font.Size, FontStyle.Regular)
+        Dim fntOld As Font = lblHelp.Font
         lblHelp.Font = fntCurrent
+        fntOld.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
 
