@@ -8,12 +8,12 @@ Partial Public Class frmHome
     ''' Archives the chosen target folder into a timestamped zip, clears it, then copies the
     ''' source folder's files and subfolders into it. Any error jumps to L1. e.Argument holds the
     ''' focused profile row and the name, staging and production boxes, read on the UI thread by
-    ''' btnProfileGo_Click; controls are set through SetOnUiThread.
+    ''' btnProfileGo_Click; controls are set through Invoke, on the thread that owns them.
     ''' </summary>
     Private Sub BackgroundWorker3_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker3.DoWork
         On Error GoTo L1
-        SetOnUiThread(Me, "Cursor", Cursors.WaitCursor)
-        SetOnUiThread(ProgressBar1, "Visible", True)
+        Invoke(Sub(f As Form) f.Cursor = Cursors.WaitCursor, Me)
+        Invoke(Sub(c As Control) c.Visible = True, ProgressBar1)
         Dim ProfilePubLoc As String
         Dim ProfileZipContent As String
         ' With no focused row this raises error 91, which L1 reports as a missing profile
@@ -42,21 +42,21 @@ Partial Public Class frmHome
             msg = "You must select to publish to Staging or Production."
             title = "Publishing Assistant"
             MsgBox(msg, MsgBoxStyle.Exclamation, title)
-            SetOnUiThread(Me, "Cursor", Cursors.Default)
+            Invoke(Sub(f As Form) f.Cursor = Cursors.Default, Me)
             e.Cancel = True
             Exit Sub
         End If
         BackgroundWorker3.ReportProgress(35)
 
-        SetOnUiThread(lblPublishProgress, "Text", "Archiving existing published content... please wait.")
+        Invoke(Sub(c As Control) c.Text = "Archiving existing published content... please wait.", lblPublishProgress)
         If Not System.IO.Directory.Exists(My.Settings.ZipArchiveLocation) Then
             System.IO.Directory.CreateDirectory(My.Settings.ZipArchiveLocation)
         End If
         ' The archive is made before the target is cleared; if zipping fails, the clear below
         ' does not run.
         System.IO.Compression.ZipFile.CreateFromDirectory(zipContentLocation2, zipFileName2)
-        SetOnUiThread(lblPublishProgress, "Text", "Finsihed archiving... publishing new content...")
-        SetOnUiThread(lblProgressPercent, "Text", "Archiving existing content...")
+        Invoke(Sub(c As Control) c.Text = "Finsihed archiving... publishing new content...", lblPublishProgress)
+        Invoke(Sub(c As Control) c.Text = "Archiving existing content...", lblProgressPercent)
         BackgroundWorker3.ReportProgress(50)
         DeleteDirectory(ProfileZipContent)
         BackgroundWorker3.ReportProgress(60)
@@ -79,7 +79,7 @@ L0:
         ElseIf chkProduction.Checked Then
             strTargetLoc = e.Argument(3)
         End If
-        SetOnUiThread(lblPublishProgress, "Visible", False)
+        Invoke(Sub(c As Control) c.Visible = False, lblPublishProgress)
         BackgroundWorker3.ReportProgress(100)
 
 ' Normal completion also falls through to here, with Err.Number 0.
@@ -127,17 +127,6 @@ L1:
                 e.Cancel = True
                 Exit Select
         End Select
-    End Sub
-
-    ''' <summary>
-    ''' Sets a property of a control on the thread that made it, as DoWork runs on a worker thread.
-    ''' </summary>
-    Private Sub SetOnUiThread(target As Control, propertyName As String, value As Object)
-        If InvokeRequired Then
-            Invoke(New Action(Of Control, String, Object)(AddressOf SetOnUiThread), target, propertyName, value)
-        Else
-            target.GetType().GetProperty(propertyName).SetValue(target, value)
-        End If
     End Sub
 
     Private Sub BackgroundWorker3_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
