@@ -1,6 +1,8 @@
 Partial Class frmHome
     Inherits System.Windows.Forms.Form
 
+#Region "Generated Code for Form Layout/Design"
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -2736,4 +2738,7 @@ Partial Class frmHome
         Me.PerformLayout()
 
     End Sub
+
+#End Region
+
 End Class

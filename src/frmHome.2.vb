@@ -1,8 +1,0 @@
-Partial Public Class frmHome
-    Inherits System.Windows.Forms.Form
-
-#Region "Generated Code for Form Layout/Design"
-
-#End Region
-
-End Class
