@@ -7,7 +7,6 @@ Imports System.Xml
 Imports System.Xml.XPath
 
 Partial Public Class frmHome
-    Inherits System.Windows.Forms.Form
 
     'Membe Variables
 

@@ -1,7 +1,6 @@
 Imports System.IO
 
 Partial Public Class frmHome
-    Inherits System.Windows.Forms.Form
 
 #Region " 7 Select the location of the files to convert to DITA - Appendix G"
     Sub ReplaceGenericTopicId()

@@ -1,5 +1,4 @@
 Partial Class frmHome
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents btnAddFilter As System.Windows.Forms.Button
     Friend WithEvents gbOpenDitaval As System.Windows.Forms.GroupBox

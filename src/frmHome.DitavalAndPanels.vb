@@ -1,7 +1,6 @@
 Imports System.ComponentModel
 Imports System.IO
 Partial Public Class frmHome
-    Inherits System.Windows.Forms.Form
 
 
 #Region "Version Information"

@@ -1,5 +1,4 @@
 Partial Class frmHome
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents lblSettings As System.Windows.Forms.Label
     Friend WithEvents picSettingsIcon As System.Windows.Forms.PictureBox

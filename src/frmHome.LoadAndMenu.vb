@@ -7,7 +7,6 @@ Imports System.Net.Mail
 Imports System.Runtime.InteropServices
 
 Partial Public Class frmHome
-    Inherits System.Windows.Forms.Form
 
 
 

@@ -1,5 +1,4 @@
 Partial Class frmHome
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents txtProfileSource1 As System.Windows.Forms.TextBox
     Friend WithEvents txtProfilePubLoc1 As System.Windows.Forms.TextBox

@@ -1,5 +1,4 @@
 Partial Public Class frmHome
-    Inherits System.Windows.Forms.Form
 
 #Region "Manage Profiles Tab"
 

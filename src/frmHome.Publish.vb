@@ -2,7 +2,6 @@ Imports System.ComponentModel
 Imports System.IO
 
 Partial Public Class frmHome
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Archives the chosen target folder into a timestamped zip, clears it, then copies the
