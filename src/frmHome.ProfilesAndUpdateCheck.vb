@@ -55,7 +55,7 @@ Partial Public Class frmHome
     End Sub
 
     Private Sub btnProfileGo_Click(sender As Object, e As EventArgs) Handles btnProfileGo.Click
-        If Not BackgroundWorker3.IsBusy Then BackgroundWorker3.RunWorkerAsync({lstProfiles.FocusedItem, txtProfileName1.Text, txtProfileStagingLoc1.Text, txtProfilePubLoc1.Text})
+        If Not BackgroundWorker3.IsBusy Then BackgroundWorker3.RunWorkerAsync({lstProfiles.FocusedItem, txtProfileName1.Text})
 
     End Sub
 

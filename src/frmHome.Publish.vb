@@ -5,29 +5,26 @@ Partial Public Class frmHome
 
     ''' <summary>
     ''' Archives the chosen target folder into a timestamped zip, clears it, then copies the
-    ''' source folder's files and subfolders into it. Any error jumps to L1. e.Argument holds the
-    ''' focused profile row and the name, staging and production boxes, read on the UI thread by
+    ''' source folder's files and subfolders into it. Any error jumps to ErrorHandler. e.Argument
+    ''' holds the focused profile row and the profile name box, read on the UI thread by
     ''' btnProfileGo_Click; controls are set through Invoke, on the thread that owns them.
     ''' </summary>
     Private Sub BackgroundWorker3_DoWork(sender As Object, e As DoWorkEventArgs) Handles BackgroundWorker3.DoWork
-        On Error GoTo L1
+        On Error GoTo ErrorHandler
         Invoke(Sub(f As Form) f.Cursor = Cursors.WaitCursor, Me)
         Invoke(Sub(c As Control) c.Visible = True, ProgressBar1)
-        Dim ProfilePubLoc As String
+        Dim ProfileSourceLoc As String
         Dim ProfileZipContent As String
-        ' With no focused row this raises error 91, which L1 reports as a missing profile
-        ' selection.
-        ProfilePubLoc = e.Argument(0).SubItems(1).Text
+        ' With no focused row this raises error 91, which ErrorHandler reports as a missing
+        ' profile selection.
+        ProfileSourceLoc = e.Argument(0).SubItems(1).Text
         ProfileZipContent = ""
-        Dim sourceDirectory2 As New System.IO.DirectoryInfo(ProfilePubLoc)
-        Dim dtNow2 As DateTime = System.DateTime.Now
-        Dim dtFormat2 As String = "yyyyMMdd-HHMM"
+        Dim sourceDirectory As New System.IO.DirectoryInfo(ProfileSourceLoc)
         ' Minute resolution, so two publishes of one profile within the same minute produce
         ' the same zip name.
-        Dim dtNowFormat2 As String = System.DateTime.Now.ToString("yyyyMMdd-HHmm")
-        dtNow2.ToString(dtFormat2)
+        Dim dtNowFormat As String = System.DateTime.Now.ToString("yyyyMMdd-HHmm")
         ' ZipArchiveLocation is joined without a separator, so it must end with one.
-        Dim zipFileName2 As String = My.Settings.ZipArchiveLocation & e.Argument(1) & "_" & dtNowFormat2 & ".zip"
+        Dim zipFileName As String = My.Settings.ZipArchiveLocation & e.Argument(1) & "_" & dtNowFormat & ".zip"
         If chkStaging.Checked Then
             ProfileZipContent = e.Argument(0).SubItems(2).Text
         End If
@@ -35,7 +32,6 @@ Partial Public Class frmHome
         If chkProduction.Checked Then
             ProfileZipContent = e.Argument(0).SubItems(3).Text
         End If
-        Dim zipContentLocation2 As String = ProfileZipContent
         If chkProduction.Checked = False And chkStaging.Checked = False Then
             Dim msg, title As String
             msg = "You must select to publish to Staging or Production."
@@ -53,54 +49,47 @@ Partial Public Class frmHome
         End If
         ' The archive is made before the target is cleared; if zipping fails, the clear below
         ' does not run.
-        System.IO.Compression.ZipFile.CreateFromDirectory(zipContentLocation2, zipFileName2)
+        System.IO.Compression.ZipFile.CreateFromDirectory(ProfileZipContent, zipFileName)
         Invoke(Sub(c As Control) c.Text = "Finsihed archiving... publishing new content...", lblPublishProgress)
         Invoke(Sub(c As Control) c.Text = "Archiving existing content...", lblProgressPercent)
         BackgroundWorker3.ReportProgress(50)
         DeleteDirectory(ProfileZipContent)
         BackgroundWorker3.ReportProgress(60)
-L0:
+CopyContent:
         'Loop through copying content to the destination web server.
         If Not Directory.Exists(ProfileZipContent) Then
             System.IO.Directory.CreateDirectory(ProfileZipContent)
         End If
         ' Overwrite is on for both files and folders, so existing names in the target are
         ' replaced.
-        For Each fi As System.IO.FileSystemInfo In sourceDirectory2.GetFileSystemInfos()
+        For Each fi As System.IO.FileSystemInfo In sourceDirectory.GetFileSystemInfos()
             Dim dest As String = Path.Combine(ProfileZipContent, fi.Name)
             ' now check whether its a file or a folder and take action accordingly
             If TypeOf fi Is System.IO.FileInfo Then System.IO.File.Copy(fi.FullName, dest, True) Else My.Computer.FileSystem.CopyDirectory(fi.FullName, dest, True)
         Next
-        Dim strProfile = e.Argument(1)
-        Dim strTargetLoc = ""
-        If chkStaging.Checked Then
-            strTargetLoc = e.Argument(2)
-        ElseIf chkProduction.Checked Then
-            strTargetLoc = e.Argument(3)
-        End If
         Invoke(Sub(c As Control) c.Visible = False, lblPublishProgress)
         BackgroundWorker3.ReportProgress(100)
 
 ' Normal completion also falls through to here, with Err.Number 0.
-L1:
+ErrorHandler:
         Select Case Err.Number
             Case 0, 20
                 Resume Next
             ' Only asked when zip output is ticked and the target folder is missing, so there is
-            ' nothing to archive; choosing Yes resumes copying at L0, which creates it.
+            ' nothing to archive; choosing Yes resumes copying at CopyContent, which creates it.
             Case 76
-                If chkZipOutput.Checked And Not Directory.Exists(zipContentLocation2) Then
+                If chkZipOutput.Checked And Not Directory.Exists(ProfileZipContent) Then
                     Dim style As MsgBoxStyle
                     Dim title, msg As String
                     Dim mymsg As MsgBoxResult
-                    msg = "Your selected output folder (" & zipContentLocation2 & ") could not be located for archiving." & vbCrLf & "Do you want to continue?"
+                    msg = "Your selected output folder (" & ProfileZipContent & ") could not be located for archiving." & vbCrLf & "Do you want to continue?"
                     title = "Zip Archive - Location not found"
                     style = MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Critical
                     mymsg = MsgBox(msg, style, title)
                     If mymsg = vbYes Then
                         'Automatically go to the next pass ignoring the error.
                         DeleteDirectory(ProfileZipContent)
-                        Resume L0
+                        Resume CopyContent
                     ElseIf mymsg = vbNo Then
                         e.Cancel = True
                     End If
@@ -120,9 +109,7 @@ L1:
                 If mymsg = vbOK Then
                 End If
             Case Else
-                Dim strErrMsg As String
-                strErrMsg = Err.Number & ": " & Err.Description
-                MsgBox(strErrMsg, MsgBoxStyle.OkOnly)
+                MsgBox(Err.Number & ": " & Err.Description, MsgBoxStyle.OkOnly)
                 e.Cancel = True
                 Exit Select
         End Select
