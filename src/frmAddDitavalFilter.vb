@@ -44,8 +44,8 @@ Public Class frmAddDitavalFilter
     End Sub
 
     Private Sub OpenAudienceList()
-        Dim wrProduct As HttpWebRequest = DirectCast(WebRequest.Create("http://documentation.example/Help/RalleVan/runtime_resources/audience.txt"), HttpWebRequest)
-        Dim wResponse As HttpWebResponse = (CType(wrProduct.GetResponse(), HttpWebResponse))
+        Dim wrAudience As HttpWebRequest = DirectCast(WebRequest.Create("http://documentation.example/Help/RalleVan/runtime_resources/audience.txt"), HttpWebRequest)
+        Dim wResponse As HttpWebResponse = (CType(wrAudience.GetResponse(), HttpWebResponse))
         Dim sr As New StreamReader(wResponse.GetResponseStream())
 
         While sr.EndOfStream = False

@@ -21,7 +21,7 @@ Public Class frmCheckForUpdate
     End Sub
 
     Private Sub CheckForNewVersionOfDITATools(ByRef currentVersion As String, ByRef newVersionDownloadLink As String, ByRef versionInfoLink As String, ByRef versionInfoDownloadLocation As String)
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim vTemp As String
         ' Download file from link to location before reading
         My.Computer.Network.DownloadFile(versionInfoLink, versionInfoDownloadLocation, Nothing, Nothing, False, 100000, True)
@@ -50,7 +50,7 @@ Public Class frmCheckForUpdate
             Loop Until vTemp Is Nothing
         End Using
         My.Computer.FileSystem.DeleteFile(versionInfoDownloadLocation) 'Delete the temporary file just downloaded to read the version information 
-L0:
+ErrorHandler:
         Select Case Err.Number
             Case 0, 20, 53
                 Resume Next

@@ -122,7 +122,7 @@ ErrHandler:
 
         Dim filepath As String = ""
         Dim newpath As String = ""
-        Dim MapName As String = ""
+        Dim relativePath As String = ""
         Dim DitamapLocationNoFileName As String = fInfo.DirectoryName
         Dim ditamapName As String = fInfo.Name
         Dim DestinationPathAndName As String = ContentLoadLocation & "\maps\" & ditamapName
@@ -160,14 +160,14 @@ ErrHandler:
 
                                 If filepath.Contains("../concepts/") Then
 
-                                    ' For example, "../concepts/sub/a.dita" gives MapName
+                                    ' For example, "../concepts/sub/a.dita" gives relativePath
                                     ' "sub/a.dita", newpath "<Dev>/concepts/sub/a.dita" and
                                     ' currentPath "<ContentLoad>\concepts\sub/a.dita". Only
                                     ' references written in this relative form match.
-                                    MapName = filepath.Replace("../concepts/", "")
+                                    relativePath = filepath.Replace("../concepts/", "")
 
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
-                                    currentPath = ContentLoadLocation & "\concepts\" & MapName
+                                    currentPath = ContentLoadLocation & "\concepts\" & relativePath
                                     ' "Processed" records that the source file was copied. A CopyFile
                                     ' error on the next line is skipped by Resume Next and the row
                                     ' is added as "Not copied".
@@ -192,10 +192,10 @@ ErrHandler:
 
                                 If filepath.Contains("../tasks/") Then
 
-                                    MapName = filepath.Replace("../tasks/", "")
+                                    relativePath = filepath.Replace("../tasks/", "")
 
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
-                                    currentPath = ContentLoadLocation & "\tasks\" & MapName
+                                    currentPath = ContentLoadLocation & "\tasks\" & relativePath
                                     If My.Computer.FileSystem.FileExists(newpath) Then
                                         Err.Clear()
                                         My.Computer.FileSystem.CopyFile(newpath, currentPath)
@@ -213,10 +213,10 @@ ErrHandler:
 
                                 If filepath.Contains("../topics/") Then
 
-                                    MapName = filepath.Replace("../topics/", "")
+                                    relativePath = filepath.Replace("../topics/", "")
 
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
-                                    currentPath = ContentLoadLocation & "\topics\" & MapName
+                                    currentPath = ContentLoadLocation & "\topics\" & relativePath
                                     If My.Computer.FileSystem.FileExists(newpath) Then
                                         Err.Clear()
                                         My.Computer.FileSystem.CopyFile(newpath, currentPath)
@@ -234,10 +234,10 @@ ErrHandler:
 
                                 If filepath.Contains("../references/") Then
 
-                                    MapName = filepath.Replace("../references/", "")
+                                    relativePath = filepath.Replace("../references/", "")
 
                                     newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
-                                    currentPath = ContentLoadLocation & "\references\" & MapName
+                                    currentPath = ContentLoadLocation & "\references\" & relativePath
                                     If My.Computer.FileSystem.FileExists(newpath) Then
                                         Err.Clear()
                                         My.Computer.FileSystem.CopyFile(newpath, currentPath)
@@ -299,10 +299,10 @@ ErrHandler:
                                         ' "<Dev>/images/pic.png" and is copied to
                                         ' "<ContentLoad>\images\pic.png". Only images referenced
                                         ' from topics found in the first pass are collected.
-                                        MapName = filepath.Replace("../images/", "")
+                                        relativePath = filepath.Replace("../images/", "")
 
                                         newpath = (DevFolderLocation & "/" & filepath.Replace("../", ""))
-                                        currentPath = ContentLoadLocation & "\images\" & MapName
+                                        currentPath = ContentLoadLocation & "\images\" & relativePath
                                         If My.Computer.FileSystem.FileExists(newpath) Then
                                             Err.Clear()
                                             My.Computer.FileSystem.CopyFile(newpath, currentPath)

@@ -211,7 +211,7 @@ DidntWork:
         'Check the folder structure
         Dim fileLoc As String = txtLocationOfConvertFiles.Text
         '
-        Dim conceptsLocation As String
+        Dim subfolderLocation As String
         Dim fileArray As String()
 
         Dim conceptsCount As Integer = 0
@@ -227,9 +227,8 @@ DidntWork:
         ' example, 4 concepts, 2 images and 1 map give Total Files = 7.
         FilesFoundCount = 0
         'Concepts location
-        conceptsLocation = fileLoc & "\concepts\"
-        ' conceptsLocation is reused as the path of each subfolder in turn.
-        If IO.Directory.Exists(conceptsLocation) Then
+        subfolderLocation = fileLoc & "\concepts\"
+        If IO.Directory.Exists(subfolderLocation) Then
             fileArray = IO.Directory.GetFiles(fileLoc & "\concepts\", "*.*", SearchOption.TopDirectoryOnly)
             For Each fileName As String In fileArray
                 conceptsCount += 1
@@ -238,80 +237,80 @@ DidntWork:
         Else
             ' Creating the missing folder lets the later steps list it as empty. Calling GetFiles
             ' on a folder that does not exist would fail.
-            My.Computer.FileSystem.CreateDirectory(conceptsLocation)
+            My.Computer.FileSystem.CreateDirectory(subfolderLocation)
         End If
 
         'Conrefs loaction
-        conceptsLocation = fileLoc & "\conrefs\"
-        If IO.Directory.Exists(conceptsLocation) Then
+        subfolderLocation = fileLoc & "\conrefs\"
+        If IO.Directory.Exists(subfolderLocation) Then
             fileArray = IO.Directory.GetFiles(fileLoc & "\conrefs\", "*.*", SearchOption.TopDirectoryOnly)
             For Each fileName As String In fileArray
                 conrefsCount += 1
                 FilesFoundCount += 1
             Next
         Else
-            My.Computer.FileSystem.CreateDirectory(conceptsLocation)
+            My.Computer.FileSystem.CreateDirectory(subfolderLocation)
         End If
 
         'Images locations
-        conceptsLocation = fileLoc & "\images\"
-        If IO.Directory.Exists(conceptsLocation) Then
+        subfolderLocation = fileLoc & "\images\"
+        If IO.Directory.Exists(subfolderLocation) Then
             fileArray = IO.Directory.GetFiles(fileLoc & "\images\", "*.*", SearchOption.TopDirectoryOnly)
             For Each fileName As String In fileArray
                 imagesCount += 1
                 FilesFoundCount += 1
             Next
         Else
-            My.Computer.FileSystem.CreateDirectory(conceptsLocation)
+            My.Computer.FileSystem.CreateDirectory(subfolderLocation)
         End If
 
         'Maps location
-        conceptsLocation = fileLoc & "\maps\"
-        If IO.Directory.Exists(conceptsLocation) Then
+        subfolderLocation = fileLoc & "\maps\"
+        If IO.Directory.Exists(subfolderLocation) Then
             fileArray = IO.Directory.GetFiles(fileLoc & "\maps\", "*.*", SearchOption.TopDirectoryOnly)
             For Each fileName As String In fileArray
                 mapsCount += 1
                 FilesFoundCount += 1
             Next
         Else
-            My.Computer.FileSystem.CreateDirectory(conceptsLocation)
+            My.Computer.FileSystem.CreateDirectory(subfolderLocation)
         End If
 
         'References location
-        conceptsLocation = fileLoc & "\references\"
-        If IO.Directory.Exists(conceptsLocation) Then
-            fileArray = IO.Directory.GetFiles(conceptsLocation, "*.*", SearchOption.TopDirectoryOnly)
+        subfolderLocation = fileLoc & "\references\"
+        If IO.Directory.Exists(subfolderLocation) Then
+            fileArray = IO.Directory.GetFiles(subfolderLocation, "*.*", SearchOption.TopDirectoryOnly)
             For Each fileName As String In fileArray
                 referencesCount += 1
                 FilesFoundCount += 1
 
             Next
         Else
-            My.Computer.FileSystem.CreateDirectory(conceptsLocation)
+            My.Computer.FileSystem.CreateDirectory(subfolderLocation)
         End If
 
         'Tasks location
-        conceptsLocation = fileLoc & "\tasks\"
-        If IO.Directory.Exists(conceptsLocation) Then
+        subfolderLocation = fileLoc & "\tasks\"
+        If IO.Directory.Exists(subfolderLocation) Then
             fileArray = IO.Directory.GetFiles(fileLoc & "\tasks\", "*.*", SearchOption.TopDirectoryOnly)
             For Each fileName As String In fileArray
                 tasksCount += 1
                 FilesFoundCount += 1
             Next
         Else
-            My.Computer.FileSystem.CreateDirectory(conceptsLocation)
+            My.Computer.FileSystem.CreateDirectory(subfolderLocation)
         End If
 
         'TOpics location
-        conceptsLocation = fileLoc & "\topics\"
-        If IO.Directory.Exists(conceptsLocation) Then
+        subfolderLocation = fileLoc & "\topics\"
+        If IO.Directory.Exists(subfolderLocation) Then
             fileArray = IO.Directory.GetFiles(fileLoc & "\topics\", "*.*", SearchOption.TopDirectoryOnly)
             For Each fileName As String In fileArray
                 topicsCount += 1
                 FilesFoundCount += 1
             Next
         Else
-            My.Computer.FileSystem.CreateDirectory(conceptsLocation)
+            My.Computer.FileSystem.CreateDirectory(subfolderLocation)
         End If
 
         'Process has begun - display a message box to ask how they'd like to proceed
@@ -659,13 +658,13 @@ DidntWork:
         '
         For Each fileName As String In fileNames
             '
-            Dim filePath As StreamReader
+            Dim fileReader As StreamReader
             ' The reader is closed before the write below, which reopens and truncates the same
             ' file.
-            filePath = File.OpenText(fileName)
-            Dim fileContent As String = filePath.ReadToEnd()
+            fileReader = File.OpenText(fileName)
+            Dim fileContent As String = fileReader.ReadToEnd()
             'Close this file before proceeding - close the file re-use it later
-            filePath.Close()
+            fileReader.Close()
             '
             fileContent = fileContent.Replace(oldFilePathToTopics, newFilePathToTopics)
             fileContent = fileContent.Replace(oldFilePathToConcepts, newFilePathToConcepts)
@@ -697,11 +696,11 @@ DidntWork:
         '
         For Each fileName As String In fileNames
             '
-            Dim filePath As StreamReader
-            filePath = File.OpenText(fileName)
-            Dim fileContent As String = filePath.ReadToEnd()
+            Dim fileReader As StreamReader
+            fileReader = File.OpenText(fileName)
+            Dim fileContent As String = fileReader.ReadToEnd()
             'Close this file before proceeding - close the file re-use it later
-            filePath.Close()
+            fileReader.Close()
             '
             fileContent = fileContent.Replace(oldFilePathToTopics, newFilePathToTopics)
             fileContent = fileContent.Replace(oldFilePathToConcepts, newFilePathToConcepts)
@@ -730,12 +729,12 @@ DidntWork:
         '
         For Each fileName As String In fileNames
             '
-            Dim filePath As StreamReader
+            Dim fileReader As StreamReader
             ' Same rewrite as the references folder.
-            filePath = File.OpenText(fileName)
-            Dim fileContent As String = filePath.ReadToEnd()
+            fileReader = File.OpenText(fileName)
+            Dim fileContent As String = fileReader.ReadToEnd()
             'Close this file before proceeding - close the file re-use it later
-            filePath.Close()
+            fileReader.Close()
             '
             fileContent = fileContent.Replace(oldFilePathToTopics, newFilePathToTopics)
             fileContent = fileContent.Replace(oldFilePathToConcepts, newFilePathToConcepts)
@@ -762,12 +761,12 @@ DidntWork:
         '
         For Each fileName As String In fileNames
             '
-            Dim filePath As StreamReader
+            Dim fileReader As StreamReader
             ' Same rewrite as the references folder.
-            filePath = File.OpenText(fileName)
-            Dim fileContent As String = filePath.ReadToEnd()
+            fileReader = File.OpenText(fileName)
+            Dim fileContent As String = fileReader.ReadToEnd()
             'Close this file before proceeding - close the file re-use it later
-            filePath.Close()
+            fileReader.Close()
             '
             fileContent = fileContent.Replace(oldFilePathToTopics, newFilePathToTopics)
             fileContent = fileContent.Replace(oldFilePathToConcepts, newFilePathToConcepts)

@@ -9,111 +9,111 @@ Partial Public Class frmHome
         Dim Path As String = txtLocationOfConvertFiles.Text
 
         'Change conceptId in the concepts folder to the file name of the topic 
-        Dim strFileName2 As String
-        Dim sr2 As StreamReader
-        Dim sw2 As StreamWriter
-        Dim sfoutput2 As String
+        Dim strFileName As String
+        Dim sr As StreamReader
+        Dim sw As StreamWriter
+        Dim sfoutput As String
 
         For Each eachFile As String In Directory.GetFiles(txtLocationOfConvertFiles.Text & "\concepts", "*.xml")
-            strFileName2 = System.IO.Path.GetFileNameWithoutExtension(eachFile)
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(eachFile)
             'Open the file to read from. 
-            sr2 = File.OpenText(eachFile)
+            sr = File.OpenText(eachFile)
             'read all data from file to string name sfoutput
-            sfoutput2 = sr2.ReadToEnd()
-            sr2.Close()
+            sfoutput = sr.ReadToEnd()
+            sr.Close()
 
             'Modify the chosen fields within sfoutput
-            sfoutput2 = sfoutput2.Replace("conceptId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("referenceId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("taskId", strFileName2)
+            sfoutput = sfoutput.Replace("conceptId", strFileName)
+            sfoutput = sfoutput.Replace("referenceId", strFileName)
+            sfoutput = sfoutput.Replace("taskId", strFileName)
 
             'Write all of the changed data back to the file. 
-            sw2 = File.CreateText(eachFile)
-            sw2.WriteLine(sfoutput2)
-            sw2.Close()
+            sw = File.CreateText(eachFile)
+            sw.WriteLine(sfoutput)
+            sw.Close()
 
         Next eachFile
 
         'Change conrefId in the conrefs folder to the file name of the topic 
         For Each eachFile As String In Directory.GetFiles(txtLocationOfConvertFiles.Text & "\conrefs", "*.xml")
-            strFileName2 = System.IO.Path.GetFileNameWithoutExtension(eachFile)
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(eachFile)
             'Open the file to read from. 
-            sr2 = File.OpenText(eachFile)
+            sr = File.OpenText(eachFile)
             'read all data from file to string name sfoutput
-            sfoutput2 = sr2.ReadToEnd()
-            sr2.Close()
+            sfoutput = sr.ReadToEnd()
+            sr.Close()
 
             'Modify the chosen fields within sfoutput
-            sfoutput2 = sfoutput2.Replace("conceptId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("referenceId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("taskId", strFileName2)
+            sfoutput = sfoutput.Replace("conceptId", strFileName)
+            sfoutput = sfoutput.Replace("referenceId", strFileName)
+            sfoutput = sfoutput.Replace("taskId", strFileName)
 
             'Write all of the changed data back to the file. 
-            sw2 = File.CreateText(eachFile)
-            sw2.WriteLine(sfoutput2)
-            sw2.Close()
+            sw = File.CreateText(eachFile)
+            sw.WriteLine(sfoutput)
+            sw.Close()
         Next eachFile
 
         'Change referenceId in the references folder to the file name of the topic 
         For Each eachFile As String In Directory.GetFiles(txtLocationOfConvertFiles.Text & "\references", "*.xml")
-            strFileName2 = System.IO.Path.GetFileNameWithoutExtension(eachFile)
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(eachFile)
             'Open the file to read from. 
-            sr2 = File.OpenText(eachFile)
+            sr = File.OpenText(eachFile)
             'read all data from file to string name sfoutput
-            sfoutput2 = sr2.ReadToEnd()
-            sr2.Close()
+            sfoutput = sr.ReadToEnd()
+            sr.Close()
 
             'Modify the chosen fields within sfoutput
-            sfoutput2 = sfoutput2.Replace("conceptId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("referenceId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("taskId", strFileName2)
+            sfoutput = sfoutput.Replace("conceptId", strFileName)
+            sfoutput = sfoutput.Replace("referenceId", strFileName)
+            sfoutput = sfoutput.Replace("taskId", strFileName)
 
             'Write all of the changed data back to the file. 
-            sw2 = File.CreateText(eachFile)
-            sw2.WriteLine(sfoutput2)
-            sw2.Close()
+            sw = File.CreateText(eachFile)
+            sw.WriteLine(sfoutput)
+            sw.Close()
 
         Next eachFile
 
         'Change taskId in the tasks folder to the file name of the topic 
         For Each eachFile As String In Directory.GetFiles(txtLocationOfConvertFiles.Text & "\tasks", "*.xml")
-            strFileName2 = System.IO.Path.GetFileNameWithoutExtension(eachFile)
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(eachFile)
             'Open the file to read from. 
-            sr2 = File.OpenText(eachFile)
+            sr = File.OpenText(eachFile)
             'read all data from file to string name sfoutput
-            sfoutput2 = sr2.ReadToEnd()
-            sr2.Close()
+            sfoutput = sr.ReadToEnd()
+            sr.Close()
 
             'Modify the chosen fields within sfoutput
-            sfoutput2 = sfoutput2.Replace("conceptId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("referenceId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("taskId", strFileName2)
+            sfoutput = sfoutput.Replace("conceptId", strFileName)
+            sfoutput = sfoutput.Replace("referenceId", strFileName)
+            sfoutput = sfoutput.Replace("taskId", strFileName)
 
             'Write all of the changed data back to the file. 
-            sw2 = File.CreateText(eachFile)
-            sw2.WriteLine(sfoutput2)
-            sw2.Close()
+            sw = File.CreateText(eachFile)
+            sw.WriteLine(sfoutput)
+            sw.Close()
         Next eachFile
 
         'Change conceptId in the topics folder to the file name of the topic 
         For Each eachFile As String In Directory.GetFiles(txtLocationOfConvertFiles.Text & "\topics", "*.xml")
 
-            strFileName2 = System.IO.Path.GetFileNameWithoutExtension(eachFile)
+            strFileName = System.IO.Path.GetFileNameWithoutExtension(eachFile)
             'Open the file to read from. 
-            sr2 = File.OpenText(eachFile)
+            sr = File.OpenText(eachFile)
             'read all data from file to string name sfoutput
-            sfoutput2 = sr2.ReadToEnd()
-            sr2.Close()
+            sfoutput = sr.ReadToEnd()
+            sr.Close()
 
             'Modify the chosen fields within sfoutput
-            sfoutput2 = sfoutput2.Replace("conceptId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("referenceId", strFileName2)
-            sfoutput2 = sfoutput2.Replace("taskId", strFileName2)
+            sfoutput = sfoutput.Replace("conceptId", strFileName)
+            sfoutput = sfoutput.Replace("referenceId", strFileName)
+            sfoutput = sfoutput.Replace("taskId", strFileName)
 
             'Write all of the changed data back to the file. 
-            sw2 = File.CreateText(eachFile)
-            sw2.WriteLine(sfoutput2)
-            sw2.Close()
+            sw = File.CreateText(eachFile)
+            sw.WriteLine(sfoutput)
+            sw.Close()
 
         Next eachFile
 
@@ -211,8 +211,8 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strConceptsDir, "\", filename)
-            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
-            File.Move(inFile, newset)
+            Dim pathWithoutExtension As String = System.IO.Path.ChangeExtension(strPath, Nothing)
+            File.Move(inFile, pathWithoutExtension)
         Next inFile
 
         arr = Directory.GetFiles(strConrefsDir, "*.xml")
@@ -220,8 +220,8 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strConrefsDir, "\", filename)
-            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
-            File.Move(inFile, newset)
+            Dim pathWithoutExtension As String = System.IO.Path.ChangeExtension(strPath, Nothing)
+            File.Move(inFile, pathWithoutExtension)
         Next inFile
 
         arr = Directory.GetFiles(strReferencesDir, "*.xml")
@@ -229,8 +229,8 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strReferencesDir, "\", filename)
-            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
-            File.Move(inFile, newset)
+            Dim pathWithoutExtension As String = System.IO.Path.ChangeExtension(strPath, Nothing)
+            File.Move(inFile, pathWithoutExtension)
         Next inFile
 
         arr = Directory.GetFiles(strTasksDir, "*.xml")
@@ -238,8 +238,8 @@ Err_Handler:
             content = File.ReadAllText(inFile)
             Dim filename = System.IO.Path.GetFileName(inFile)
             strPath = String.Concat(strTasksDir, "\", filename)
-            Dim newset As String = System.IO.Path.ChangeExtension(strPath, Nothing)
-            File.Move(inFile, newset)
+            Dim pathWithoutExtension As String = System.IO.Path.ChangeExtension(strPath, Nothing)
+            File.Move(inFile, pathWithoutExtension)
         Next inFile
 
 

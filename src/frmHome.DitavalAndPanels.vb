@@ -28,7 +28,7 @@ Partial Public Class frmHome
 #Region "Update"
 
     Private Sub btnUpdate_Click(sender As Object, e As EventArgs) Handles btnUpdate.Click
-        Dim DLokButtonPath As New FolderBrowserDialog
+        Dim dlg As New FolderBrowserDialog
         Dim FileName As String = ""
 
         On Error GoTo Err:
@@ -40,22 +40,22 @@ Partial Public Class frmHome
             .Visible = True
         End With
         ' Allow the user to choose a folder
-        With DLokButtonPath
+        With dlg
             .Description = "Select a folder where you want to save the new version of SelvoTix DITA Tools."
             .RootFolder = Environment.SpecialFolder.Personal
             .ShowDialog()
         End With
         ' Download the file to the selected location
-        If DLokButtonPath.SelectedPath <> "" Then
+        If dlg.SelectedPath <> "" Then
             ' The leading backslash joins the name to the chosen folder. For example, C:\Tools
             ' with version 2.1 gives C:\Tools\RalleVan_2.1.exe.
             FileName = "\RalleVan_" & newVersionStatic.Replace("\", "_").Replace("/", "_") & ".exe"
-            My.Computer.Network.DownloadFile(UpdateLocation, DLokButtonPath.SelectedPath & FileName)
+            My.Computer.Network.DownloadFile(UpdateLocation, dlg.SelectedPath & FileName)
             btnUpdate.Visible = False
             btnOpenDlownloadLocation.Visible = True
             ' This is set only after a successful download, the same moment the open-location
             ' button becomes visible, so that button always has a folder to open.
-            DownloadLocation = DLokButtonPath.SelectedPath
+            DownloadLocation = dlg.SelectedPath
             lblDownloading.Text = "Download complete!"
         Else
             lblDownloading.Visible = False
@@ -74,7 +74,7 @@ Err:
             Case 57 'File already exists
                 lblDownloading.Visible = False
                 MsgBox("A file with the exact filename already exists in the selected location: " & vbNewLine _
-            & DLokButtonPath.SelectedPath & FileName & vbNewLine & vbNewLine & _
+            & dlg.SelectedPath & FileName & vbNewLine & vbNewLine & _
             "Please remove the existing file or save to another location.")
             Case 20 '<<File or folder not found>>: User pressed cancel button
                 Exit Sub
@@ -537,7 +537,7 @@ Err:
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnProfilesFileLoc.Click
+    Private Sub btnProfilesFileLoc_Click(sender As Object, e As EventArgs) Handles btnProfilesFileLoc.Click
         ' This opens the folder that holds profiles.txt.
         Process.Start(Application.UserAppDataPath)
     End Sub

@@ -256,12 +256,12 @@ Partial Public Class frmHome
                 ' block makes Lines(i + n) throw and stops the load there. A data line that is
                 ' exactly "--" is read as the start of a new block.
                 If line = "--" Then
-                    Dim strTextBlock As New ListViewItem
-                    strTextBlock.Text = objProfileFile.Lines(i + 1)
-                    strTextBlock.SubItems.Add(objProfileFile.Lines(i + 2))
-                    strTextBlock.SubItems.Add(objProfileFile.Lines(i + 3))
-                    strTextBlock.SubItems.Add(objProfileFile.Lines(i + 4))
-                    lstProfiles.Items.Add(strTextBlock)
+                    Dim profileItem As New ListViewItem
+                    profileItem.Text = objProfileFile.Lines(i + 1)
+                    profileItem.SubItems.Add(objProfileFile.Lines(i + 2))
+                    profileItem.SubItems.Add(objProfileFile.Lines(i + 3))
+                    profileItem.SubItems.Add(objProfileFile.Lines(i + 4))
+                    lstProfiles.Items.Add(profileItem)
                 End If
                 i = i + 1
             Next
