@@ -515,7 +515,6 @@ errHandler:
     Sub ChangeFileExtensions()
         On Error GoTo errHandler
         Dim newFilename As String
-        Dim varOldFileExt As String = ".dita"
         Dim varNewFileExt As String = ".xml"
 
         ' Change files to .xml from .dita in the concepts folder

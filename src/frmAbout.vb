@@ -93,8 +93,8 @@ Public Class frmAbout
         End If
 
         ' Compute new location
-        Dim iLeft = CInt(workArea.Left + (workArea.Width - frm.Width) \ 2)
-        Dim iTop = CInt(workArea.Top + (workArea.Height - frm.Height) \ 2)
+        Dim iLeft = workArea.Left + (workArea.Width - frm.Width) \ 2
+        Dim iTop = workArea.Top + (workArea.Height - frm.Height) \ 2
 
         ' Set new form location
         frm.Location = New System.Drawing.Point(iLeft, iTop)

@@ -2,7 +2,6 @@ Imports System.Net
 Imports System.IO
 
 Public Class frmAddDitavalFilter
-    Dim streamer As StreamReader
     Dim _frmHome As frmHome
 
     ''' <summary>

@@ -17,7 +17,7 @@ Public Class frmContentCrawler
         Dim myStream As System.IO.Stream
         ' Only the chosen path is used. The stream is opened just to be closed again.
         myStream = OpenFileDialog1.OpenFile()
-        txtDitamap.Text = OpenFileDialog1.FileName.ToString
+        txtDitamap.Text = OpenFileDialog1.FileName
         If (myStream IsNot Nothing) Then
             myStream.Close()
         End If
@@ -117,18 +117,15 @@ ErrHandler:
         On Error Resume Next
 
         Dim source As String = CStr(Invoke(Function(t As TextBox) t.Text, txtDitamap))
-        Dim destination As String = ContentLoadLocation & "\maps"
         Dim fInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(source)
 
         Dim filepath As String = ""
         Dim newpath As String = ""
         Dim relativePath As String = ""
-        Dim DitamapLocationNoFileName As String = fInfo.DirectoryName
         Dim ditamapName As String = fInfo.Name
         Dim DestinationPathAndName As String = ContentLoadLocation & "\maps\" & ditamapName
 
         Dim DevFolderLocation As String = CStr(Invoke(Function(t As TextBox) t.Text, txtDevFolder))
-        Dim DevConceptsFolderPath As String = DevFolderLocation & "\concepts\"
         Dim currentPath As String = ""
 
         Invoke(Sub(l As Label) l.Text = "Processing DITAMAP...", lblProcessingDetails)
@@ -425,18 +422,15 @@ ErrHandler:
     End Sub
 
     Private Sub ListView1_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles ListView1.ColumnClick
-        Dim intColumn As Integer
-        intColumn = e.Column
+        If e.Column = 0 Then
 
-        If intColumn = 0 Then
+            ' The first click sorts descending, and later clicks alternate between descending and
+            ' ascending.
+            If ListView1.Sorting <> SortOrder.Descending Then
+                ListView1.Sorting = SortOrder.Descending
 
-            ' Columns(0).ListView is ListView1 itself. The first click sorts descending, and later
-            ' clicks alternate between descending and ascending.
-            If ListView1.Columns(0).ListView.Sorting <> SortOrder.Descending Then
-                ListView1.Columns(0).ListView.Sorting = SortOrder.Descending
-
-            ElseIf ListView1.Columns(0).ListView.Sorting <> SortOrder.Ascending Then
-                ListView1.Columns(0).ListView.Sorting = SortOrder.Ascending
+            ElseIf ListView1.Sorting <> SortOrder.Ascending Then
+                ListView1.Sorting = SortOrder.Ascending
             End If
         End If
 

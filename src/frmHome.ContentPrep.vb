@@ -558,7 +558,6 @@ DidntWork:
         '
         ' Replace image link names
         Dim fileNames As String() = IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\concepts", "*.xml")
-        Dim controlFiles As String
         Dim NewContent As String
         Dim controlWriter As StreamWriter
         Dim controlReader As StreamReader
@@ -651,10 +650,9 @@ DidntWork:
         '============================================
         '
         'Concepts
-        Dim dir As String = txtLocationOfConvertFiles.Text & "\concepts"
         ' Only *.xml files are listed here, which is why ChangeFileExtensions must run before this
         ' method.
-        fileNames = IO.Directory.GetFiles(dir, "*.xml")
+        fileNames = IO.Directory.GetFiles(txtLocationOfConvertFiles.Text & "\concepts", "*.xml")
         '
         For Each fileName As String In fileNames
             '

@@ -6,8 +6,6 @@ Partial Public Class frmHome
     Sub ReplaceGenericTopicId()
         On Error Resume Next
 
-        Dim Path As String = txtLocationOfConvertFiles.Text
-
         'Change conceptId in the concepts folder to the file name of the topic 
         Dim strFileName As String
         Dim sr As StreamReader
@@ -369,7 +367,6 @@ Err_Handler:
         'Will not announce that there is an error. Will just run a second time potentially and no related error will appear
         On Error Resume Next
 
-        Dim fileVersion As String = Application.ProductVersion
         lblLatestVersion.Text = "A new version of SelvoTix DITA Tools is available: "
         lblDownloading.Visible = False
 

@@ -303,7 +303,6 @@ Err:
             ' The trailing backslash leaves the text ready for the file name to be typed after the
             ' folder.
             txtDitavalName.Text = fbd.SelectedPath & "\"
-            Dim root As Environment.SpecialFolder = fbd.RootFolder
         End If
     End Sub
 
@@ -569,7 +568,6 @@ Err:
         If lstProfiles.SelectedItems.Count <= 0 Then
 
         Else
-            Dim selectProfile As Integer = lstProfiles.FocusedItem.Index
             txtProfileName.Text = lstProfiles.FocusedItem.Text
             txtProfileName1.Text = lstProfiles.FocusedItem.Text
             txtProfileSource.Text = lstProfiles.FocusedItem.SubItems(1).Text

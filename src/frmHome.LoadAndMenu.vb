@@ -14,7 +14,6 @@ Partial Public Class frmHome
         ' These three values are read before the header and button bar are resized below, so they
         ' use the designer heights, not the 25 and 62 set later in this method.
         Dim intTopOfPanels As Integer = picHeader.Height + picButtonbar.Height + pnlInfo.Height ''Calculate the y-axis location for the lower panels to start.
-        Dim intHeightOfPanels As Integer = Me.Height - picHeader.Height - picButtonbar.Height - pnlInfo.Height - StatusStrip1.Height 'Calculate the height of the lower panels.
         Dim intTopOfSidePanels As Integer = picHeader.Height + picButtonbar.Height + pnlInfo.Height ''Calculate the y-axis location for the side panels (Options panels) to start.
         ' This is a shared property, so it turns off the cross-thread check for every control in
         ' the application, not only the progress bars.
@@ -286,7 +285,6 @@ Partial Public Class frmHome
     Private Sub CheckForAllUpdates()
         ' Both checks share one positional order: current version, setup.exe URL, versioninfo.txt
         ' URL, local temp file.
-        Dim strCurrentAppVersion As String = Application.ProductVersion
         Dim strPathToCurrentVersionTxtDITAOT As String = "C:\DITA-OT\DITA-OT-TALLENEX\tallenex_version.txt" '-- Hardcoded so that we always check the current DITA-OT location saved by the DITA-OT Installer, even if the DITA-OT installation is moved.
         Dim strLookHereForAvailableVersion As String = "http://docs.example/Help/SelvoTix_Tools/DITAOTInstaller/release/setup.exe"
         Dim strGetNewVersionInfoFromHere As String = "http://docs.example/Help/SelvoTix_Tools/DITAOTInstaller/release/versioninfo.txt"

@@ -161,7 +161,6 @@ Partial Public Class frmHome
 
         ElseIf btnAddEditProfile.Text = "Update" Then
 
-            Dim updateProfile As New ListViewItem
 
 
 
@@ -198,7 +197,6 @@ Partial Public Class frmHome
 
     Private Sub btnProfileUpdate_Click_1(sender As Object, e As EventArgs)
 
-        Dim updateProfile As New ListViewItem
 
 
         Dim selectedProfile As ListViewItem

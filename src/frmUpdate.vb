@@ -9,7 +9,6 @@ Public Class frmUpdate
 
     Private Sub frmUpdate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next
-        Dim currentVersion As String = Application.ProductVersion
         lblLatestVersion.Text = "A new version of SelvoTix DITA Tools is available: "
         lblDownloading.Visible = False
         With cbOpenDownloadFolder
@@ -61,9 +60,7 @@ Public Class frmUpdate
 errEnd:
         Exit Sub
 errH:
-        Dim intErrNumber As Integer
-        intErrNumber = Err.Number
-        Select Case intErrNumber
+        Select Case Err.Number
             Case 5
                 MsgBox("Timeout connecting to server. Please try again later." & vbCrLf & vbCrLf & "If this error persists, please contact Jordan Avery.")
             Case 57
