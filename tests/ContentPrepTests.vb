@@ -1,6 +1,5 @@
 ''' <summary>
-''' Content Prep conversion in frmHome (job 4) and Form1 (job 17), and the rules the conversion
-''' rests on.
+''' Content Prep conversion in frmHome and Form1, and the rules the conversion rests on.
 ''' </summary>
 Public Class ContentPrepTests
 

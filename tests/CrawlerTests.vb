@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Map Crawler (job 5), opened from the Content Prep panel of the main window as the program
+''' The Map Crawler, opened from the Content Prep panel of the main window as the program
 ''' runs it: the default instance of frmHome.
 ''' </summary>
 Public Class CrawlerTests

@@ -123,7 +123,7 @@ Public Class DitavalTests
         Scratch.NewFolder()
         Dim home = OpenCreator()
         Try
-            ' The designer hides the button; its handler is the job.
+            ' The designer hides the button; its handler is what is tested.
             home.btnRunDitavalWizard.Visible = True
             home.btnRunDitavalWizard.PerformClick()
             Dim wizard = Assert.Single(Application.OpenForms.OfType(Of frmDitavalCreator)())

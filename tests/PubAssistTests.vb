@@ -5,7 +5,7 @@ Public Class PubAssistTests
         File.Delete(ProfilesFile())
         Dim home As New frmHome
         home.Show()
-        ' The designer hides every way in; its handler is the job.
+        ' The designer hides every way in; its handler is what is tested.
         home.btnPublishingAssistant.Visible = True
         home.btnPublishingAssistant.PerformClick()
         home.BackgroundWorker3 = New UiThreadWorker With {.WorkerReportsProgress = True}
