@@ -4,11 +4,6 @@ Partial Public Class frmHome
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Friend WithEvents lets any procedure in this class attach to these controls with a Handles
-    ''' clause. Assigning a different control to one of these fields moves those handlers to the new
-    ''' instance, and assigning Nothing detaches them.
-    ''' </summary>
     Friend WithEvents picHeader As System.Windows.Forms.PictureBox
     Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents btnMinimize As System.Windows.Forms.Button
@@ -39,12 +34,6 @@ Partial Public Class frmHome
     Friend WithEvents txtLocationOfConvertFiles As System.Windows.Forms.TextBox
     Friend WithEvents lblSelectFileLocation As System.Windows.Forms.Label
     Friend WithEvents txtConvertDesc As System.Windows.Forms.TextBox
-    ''' <summary>
-    ''' A BackgroundWorker runs DoWork on a thread-pool thread, so DoWork must not touch any control
-    ''' on this form. ProgressChanged and RunWorkerCompleted are raised back on the UI thread when
-    ''' RunWorkerAsync was called from it. Calling RunWorkerAsync while IsBusy is True throws
-    ''' InvalidOperationException.
-    ''' </summary>
     Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
@@ -57,19 +46,12 @@ Partial Public Class frmHome
     Friend WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
     Friend WithEvents btnRunDitavalWizard As System.Windows.Forms.Button
     Friend WithEvents cbSaveAsDefaultLocation As System.Windows.Forms.CheckBox
-    ''' <summary>
-    ''' This worker follows the same one-run-at-a-time rule as BackgroundWorker1. It is a separate
-    ''' instance, so it can run alongside the other workers.
-    ''' </summary>
     Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
     Friend WithEvents picButtonbar As System.Windows.Forms.PictureBox
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents StripStatusVersion As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblPublishProgress As System.Windows.Forms.Label
-    ''' <summary>
-    ''' This bar has the same Value range rule as progbarCheckUpdate.
-    ''' </summary>
     Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
 
     ''' <summary>
